@@ -1,0 +1,519 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Holds 20 preset speeds: indices 0-9 are upload and 10-19 are download. Each half is 10%,
+    ''' 20%, 40%, 60%, 80%, 120%, 140%, 160%, 200% and 300% of a base limit. The array must be sized
+    ''' to at least 20 before ComputePresetSpeeds first runs, or the writes there throw.
+    ''' </summary>
+    Private _speedPresets() As UInt32
+
+    Private Sub ValidateUploadLimit(ByVal sender As Object, ByVal e As EventArgs)
+
+        ' Comparing a String to Nothing in VB is also true for an empty string, so a cleared box
+        ' becomes 0.
+        If GetUploadLimitBox().Text = Nothing Then
+            GetUploadLimitBox().Text = 0
+        End If
+
+        Try
+
+            ' Non-numeric or negative text makes CULng throw. The Catch then resets the box to 0,
+            ' so the label always shows a parsed value.
+            If CULng(GetUploadLimitBox().Text) > Limits.MaxUploadSpeed Then
+                GetUploadLimitBox().Text = Limits.MaxUploadSpeed
+            End If
+            GetUploadLimitLabel().Text = SystemInfo.FormatByteSize(CULng(GetUploadLimitBox().Text), True)
+
+        Catch
+            GetUploadLimitBox().Text = 0
+            GetUploadLimitLabel().Text = SystemInfo.FormatByteSize(CULng(GetUploadLimitBox().Text), True)
+        End Try
+
+    End Sub
+
+    Private Sub ValidateDownloadLimit(ByVal sender As Object, ByVal e As EventArgs)
+
+        ' Same rules as the upload box: empty becomes 0, values above Limits.MaxDownloadSpeed are
+        ' clamped, and unparsable text resets to 0.
+        If GetDownloadLimitBox().Text = Nothing Then
+            GetDownloadLimitBox().Text = 0
+        End If
+
+        Try
+
+            If CULng(GetDownloadLimitBox().Text) > Limits.MaxDownloadSpeed Then
+                GetDownloadLimitBox().Text = Limits.MaxDownloadSpeed
+            End If
+            GetDownloadLimitLabel().Text = SystemInfo.FormatByteSize(CULng(GetDownloadLimitBox().Text), True)
+
+        Catch
+            GetDownloadLimitBox().Text = 0
+            GetDownloadLimitLabel().Text = SystemInfo.FormatByteSize(CULng(GetDownloadLimitBox().Text), True)
+        End Try
+
+    End Sub
+
+    Private Sub ApplySpeedLimits(ByVal sender As Object, ByVal e As EventArgs)
+
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+
+            ' The indeterminate state means a mixed selection. In that case each item keeps its
+            ' own gradual setting.
+            If GetGradualSpeedCheckBox().CheckState <> CheckState.Indeterminate Then
+                t.tGradualSpeeds = GetGradualSpeedCheckBox().Checked
+            End If
+            ' When the box holds this lookup string, the item's current upload limit is left as it
+            ' is.
+            If GetUploadLimitBox().Text <> StringTable.Lookup(421105869) Then
+                t.tMaxUploadSpeed = CUInt(GetUploadLimitBox().Text)
+            End If
+
+            If GetDownloadLimitBox().Text <> StringTable.Lookup(421105869) Then
+                t.tMaxDownloadSpeed = CUInt(GetDownloadLimitBox().Text)
+            End If
+
+        Next
+
+        ' Disabled until one of the EnableAfterLimit handlers sees another edit, reset or copy.
+        GetApplyLimitsButton().Enabled = False
+
+    End Sub
+
+    Private Sub EnableAfterLimitEdit(ByVal sender As Object, ByVal e As EventArgs)
+
+        GetApplyLimitsButton().Enabled = True
+
+    End Sub
+
+    Private Sub EnableAfterLimitReset(ByVal sender As Object, ByVal e As EventArgs)
+
+        GetApplyLimitsButton().Enabled = True
+
+    End Sub
+
+    Private Sub EnableAfterLimitCopy(ByVal sender As Object, ByVal e As EventArgs)
+
+        GetApplyLimitsButton().Enabled = True
+
+    End Sub
+
+    Private Sub UpdateMenuState(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+
+        ' Runs as the menu opens. With nothing selected, every selection-dependent item is
+        ' disabled.
+        If GetObjectListView().SelectedObjects.Count <= 0 Then
+            GetContextMenuItem().Enabled = False
+            GetSecondaryMenuItem().Enabled = False
+            GetMenuItemThirteen().Enabled = False
+            GetImportMenuItem().Enabled = False
+            GetMenuItemSixteen().Enabled = False
+            GetMenuItemFourteen().Enabled = False
+            GetMenuItemFifteen().Enabled = False
+            GetMenuItemSeventeen().Enabled = False
+            GetMenuItemEighteen().Enabled = False
+            GetMenuItemNineteen().Enabled = False
+        Else
+
+            If GetObjectListView().SelectedObjects.Count = 1 Then
+                GetMenuItemSixteen().Enabled = True
+                GetImportMenuItem().Enabled = True
+                GetContextMenuItem().Enabled = False
+                GetSecondaryMenuItem().Enabled = False
+                GetMenuItemThirteen().Enabled = False
+                GetMenuItemFourteen().Enabled = False
+                GetMenuItemNineteen().Enabled = True
+                Dim item As HashedItem = GetObjectListView().SelectedObjects(0)
+                ' For a single item, MenuItemFifteen depends on local files. A multi-selection
+                ' enables it without this check.
+                If item.HasLocalFiles() = True Then
+                    GetMenuItemFifteen().Enabled = True
+                Else
+                    GetMenuItemFifteen().Enabled = False
+                End If
+                ' A paused item gets SecondaryMenuItem and MenuItemFourteen. A running one gets
+                ' ContextMenuItem, MenuItemThirteen, Seventeen and Eighteen.
+                If item.IsPaused() = True Then
+                    GetSecondaryMenuItem().Enabled = True
+                    GetMenuItemFourteen().Enabled = True
+
+                    GetMenuItemSeventeen().Enabled = False
+                    GetMenuItemEighteen().Enabled = False
+
+                Else
+                    GetContextMenuItem().Enabled = True
+                    GetMenuItemThirteen().Enabled = True
+
+                    GetMenuItemSeventeen().Enabled = True
+                    GetMenuItemEighteen().Enabled = True
+                End If
+                ComputePresetSpeeds(item.tMaxUploadSpeed, item.tMaxDownloadSpeed)
+            Else
+
+                GetMenuItemSixteen().Enabled = False
+                GetMenuItemNineteen().Enabled = False
+                GetMenuItemSeventeen().Enabled = False
+
+                GetMenuItemEighteen().Enabled = False
+                Dim oneIsPaused As Boolean = False
+                Dim oneIsStarted As Boolean = False
+                Dim oneIsNotAwaitingHashCheck As Boolean = False
+                Dim avgTotalUp As ULong = 0
+                Dim avgTotalDown As ULong = 0
+
+                ' In a mixed selection both groups can be enabled. Each flag only needs one
+                ' matching item.
+                For Each t As HashedItem In GetObjectListView().SelectedObjects
+                    If t.IsPaused() = True Then
+                        oneIsPaused = True
+                    Else
+                        oneIsStarted = True
+                        oneIsNotAwaitingHashCheck = True
+                    End If
+                    avgTotalUp = avgTotalUp + t.tMaxUploadSpeed
+                    avgTotalDown = avgTotalDown + t.tMaxDownloadSpeed
+                Next
+
+                GetImportMenuItem().Enabled = True
+
+                ' Dividing with "/" yields a Double, which is narrowed to UInt32 with banker's
+                ' rounding. For example, limits of 100 and 201 give 301 / 2 = 150.5, which becomes
+                ' 150.
+                ComputePresetSpeeds(avgTotalUp / GetObjectListView().SelectedObjects.Count, avgTotalDown / GetObjectListView().SelectedObjects.Count)
+
+                GetMenuItemFifteen().Enabled = True
+
+                If oneIsStarted = True Then
+                    GetContextMenuItem().Enabled = True
+                Else
+                    GetContextMenuItem().Enabled = False
+                End If
+
+                If oneIsNotAwaitingHashCheck = True Then
+                    GetMenuItemThirteen().Enabled = True
+                Else
+                    GetMenuItemThirteen().Enabled = False
+                End If
+
+                If oneIsPaused = True Then
+                    GetSecondaryMenuItem().Enabled = True
+                    GetMenuItemFourteen().Enabled = True
+                Else
+                    GetSecondaryMenuItem().Enabled = False
+                    GetMenuItemFourteen().Enabled = False
+                End If
+            End If
+
+        End If
+
+    End Sub
+
+    Private Sub PauseSelected(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            ' Items already in the target state are skipped, so mixed selections are safe to pass
+            ' in whole.
+            If t.IsPaused() = False Then
+                t.Pause()
+            End If
+        Next
+
+    End Sub
+
+    Private Sub ResumeSelected(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            If t.IsPaused() = True Then
+                t.Resume()
+            End If
+        Next
+    End Sub
+
+    Private Sub RemoveSelectedTorrents(ByVal sender As Object, ByVal e As EventArgs)
+        If CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083121))) Then
+            ' The styles combine as 16 Or 4 Or 32 = 52, so this shows Yes and No buttons. Only No
+            ' cancels; closing the box any other way still removes.
+            If MsgBox(AppSettingsLoader.CurrentSettings.GetText(StringTable.Lookup(421105806), StringTable.Lookup(421105808)), MsgBoxStyle.Critical Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Nothing) = MsgBoxResult.No Then Return
+        End If
+
+        ' Items are gathered first and removed in a second pass, so the session is never changed
+        ' while the selection is being walked. Only items that are not paused are collected.
+        Dim ce As HashedItemCollection = New HashedItemCollection()
+
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            If t.IsPaused() = False Then
+                ce.AddItem(t)
+            End If
+        Next
+
+        For Each t As HashedItem In ce
+            ' Each item is shut down before it leaves the session.
+            t.Shutdown()
+            GlobalState.Session.RemoveItem(t)
+        Next
+
+        ce.Clear()
+        ce = Nothing
+
+        ' The list is rebound to the session because removed items would otherwise remain
+        ' displayed.
+        GetObjectListView().SetObjects(GlobalState.Session)
+        RefreshStatus(Nothing, Nothing)
+
+    End Sub
+
+    Private Sub StartSelected(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            If t.IsPaused() = True Then
+                t.Start()
+            End If
+        Next
+    End Sub
+
+    Private Sub VerifySelected(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            ' Every selected item is verified, whatever its state.
+            t.Verify()
+        Next
+    End Sub
+
+    Private Sub EditTorrentProperties(ByVal sender As Object, ByVal e As EventArgs)
+        ' The button flags combine as AbortRetryIgnore (2) Or OkCancel (1) = 3, which is the
+        ' YesNoCancel set, so a Yes result is possible; the icon flags combine as 16 Or 32 = 48,
+        ' the exclamation icon.
+        If MsgBox(AppSettingsLoader.CurrentSettings.GetText(StringTable.Lookup(421105778), StringTable.Lookup(421105732)), MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.OkCancel, Nothing) = MsgBoxResult.Yes Then
+
+            ' The dialog only ever edits a single item, so with several selected, a Yes answer
+            ' does nothing.
+            If GetObjectListView().SelectedObjects.Count = 1 Then
+                ' The dialog is told whether the download is complete, judged by zero bytes left
+                ' on the session's entry for this hash.
+                If GlobalState.Session.FindByHash(DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).tHash).tTotalBytesLeft > 0 Then
+                    MyProviders.GetForms().TorrentPropertiesForm().SetCompleted(False)
+                Else
+                    MyProviders.GetForms().TorrentPropertiesForm().SetCompleted(True)
+                End If
+                If MyProviders.GetForms().TorrentPropertiesForm().ShowDialog() = DialogResult.OK Then
+                    ' SortedList.Clone makes a shallow copy, so the item does not hold the same
+                    ' list instance the dialog keeps and reuses. The new state is saved right
+                    ' after it is applied.
+                    DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).ApplyProperties(CType(MyProviders.GetForms().TorrentPropertiesForm().GetProperties().Clone(), SortedList))
+                    DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).SaveState()
+
+                End If
+            End If
+        End If
+    End Sub
+
+    Private Sub EditSeedingLimits(ByVal sender As Object, ByVal e As EventArgs)
+        ' Same flag arithmetic as the properties dialog: the buttons come out as Yes, No and
+        ' Cancel, and only Yes goes on to the dialog.
+        If MsgBox(AppSettingsLoader.CurrentSettings.GetText(StringTable.Lookup(421106175), StringTable.Lookup(421106113)), MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.OkCancel, Nothing) = MsgBoxResult.Yes Then
+            If GetObjectListView().SelectedObjects.Count = 1 Then
+                ' A finished item has its three limit boxes disabled. Otherwise the info text
+                ' reports the percent done and the remaining size.
+                If DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).tTotalBytesLeft = 0 Then
+                    MyProviders.GetForms().SeedingLimitsForm().GetInfoLabel().Text = AppSettingsLoader.CurrentSettings.GetText(StringTable.Lookup(421106073), StringTable.Lookup(421106019))
+                    MyProviders.GetForms().SeedingLimitsForm().GetFirstLimitBox().Enabled = False
+                    MyProviders.GetForms().SeedingLimitsForm().GetSecondLimitBox().Enabled = False
+                    MyProviders.GetForms().SeedingLimitsForm().GetThirdLimitBox().Enabled = False
+                Else
+                    MyProviders.GetForms().SeedingLimitsForm().GetInfoLabel().Text = String.Format(AppSettingsLoader.CurrentSettings.GetText(StringTable.Lookup(421105999), StringTable.Lookup(421106001)), DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).tPercentDone, SystemInfo.FormatByteSize(DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).tTotalBytesLeft, False))
+                    MyProviders.GetForms().SeedingLimitsForm().GetFirstLimitBox().Enabled = True
+                    MyProviders.GetForms().SeedingLimitsForm().GetSecondLimitBox().Enabled = True
+                    MyProviders.GetForms().SeedingLimitsForm().GetThirdLimitBox().Enabled = True
+                End If
+                If MyProviders.GetForms().SeedingLimitsForm().ShowDialog() = DialogResult.OK Then
+                    DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).SetSeedingLimits(MyProviders.GetForms().SeedingLimitsForm().GetFirstLimit(), MyProviders.GetForms().SeedingLimitsForm().GetSecondLimit(), MyProviders.GetForms().SeedingLimitsForm().GetThirdLimit())
+                End If
+            End If
+        End If
+    End Sub
+    Private Sub ShowTorrentDetails(ByVal sender As Object, ByVal e As EventArgs)
+
+        If GetObjectListView().SelectedObjects.Count = 1 Then
+            MyProviders.GetForms().DetailsForm().LoadItem(DirectCast(GetObjectListView().SelectedObjects(0), HashedItem))
+            ' The list is refreshed only when the dialog returns OK.
+            If MyProviders.GetForms().DetailsForm().ShowDialog() = DialogResult.OK Then
+                GetObjectListView().RefreshObjects(GlobalState.Session)
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The bases are clamped before scaling. Upload is capped at 1572860, so its 300% preset is
+    ''' 4718580. Download is capped at 2621435, so its 300% preset is 7864305. Both fit in UInt32,
+    ''' so the CUInt calls in the x3 steps do not overflow.
+    ''' </summary>
+    Private Sub ComputePresetSpeeds(ByVal upload As UInt32, ByVal download As UInt32)
+        If upload > 1572864 Then
+            upload = 1572860
+        End If
+        ' A floor of 5 keeps the base above zero. The 10% preset can still round to 0, because 5 /
+        ' 10 = 0.5 rounds to even.
+        If upload < 5 Then upload = 5
+        If download > 2621440 Then
+            download = 2621435
+        End If
+        If download < 5 Then download = 5
+
+        ' Worked example for an upload base of 1000: 100, 200, 400, 600 (1000 / 1.6667 = 599.99),
+        ' 800, 1200, 1400, 1600, 2000, 3000.
+        _speedPresets(0) = CUInt(upload / 10)
+        _speedPresets(1) = CUInt(upload / 5)
+        _speedPresets(2) = CUInt(upload / 2.5)
+        _speedPresets(3) = CUInt(upload / 1.6667)
+        _speedPresets(4) = CUInt(upload / 1.25)
+        _speedPresets(5) = CUInt(upload * 1.2)
+        _speedPresets(6) = CUInt(upload * 1.4)
+        _speedPresets(7) = CUInt(upload * 1.6)
+        _speedPresets(8) = CUInt(upload * 2)
+        _speedPresets(9) = CUInt(upload * 3)
+
+        _speedPresets(10) = CUInt(download / 10)
+        _speedPresets(11) = CUInt(download / 5)
+        _speedPresets(12) = CUInt(download / 2.5)
+        _speedPresets(13) = CUInt(download / 1.6667)
+        _speedPresets(14) = CUInt(download / 1.25)
+        _speedPresets(15) = CUInt(download * 1.2)
+        _speedPresets(16) = CUInt(download * 1.4)
+        _speedPresets(17) = CUInt(download * 1.6)
+        _speedPresets(18) = CUInt(download * 2)
+        _speedPresets(19) = CUInt(download * 3)
+
+
+        ' The menu items are filled in array order. Reordering either list makes a label disagree
+        ' with the value its handler applies.
+        GetRenameMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(0), True)
+        GetHelpMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(1), True)
+        GetAboutMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(2), True)
+        GetSettingsMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(3), True)
+        GetZoomMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(4), True)
+        GetNextMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(5), True)
+        GetPreviousMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(6), True)
+        GetSelectAllMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(7), True)
+        GetInvertMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(8), True)
+        GetMoveMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(9), True)
+
+        GetDownloadPresetItem1().Text = SystemInfo.FormatByteSize(_speedPresets(10), True)
+        GetDeleteMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(11), True)
+        GetUndoMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(12), True)
+        GetRedoMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(13), True)
+        GetPinMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(14), True)
+        GetUnpinMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(15), True)
+        GetLockMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(16), True)
+        GetSpareItem().Text = SystemInfo.FormatByteSize(_speedPresets(17), True)
+        GetDownloadPresetItem9().Text = SystemInfo.FormatByteSize(_speedPresets(18), True)
+        GetDownloadPresetItem10().Text = SystemInfo.FormatByteSize(_speedPresets(19), True)
+    End Sub
+
+    Private Sub SetUploadTo10Percent(ByVal sender As Object, ByVal e As EventArgs)
+        ' The presets come from the limits seen when the menu last opened: one item's own limits,
+        ' or the average across a multi-selection. The same value is written to every selected
+        ' item.
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            t.tMaxUploadSpeed = _speedPresets(0)
+        Next
+    End Sub
+
+    Private Sub SetUploadTo20Percent(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            t.tMaxUploadSpeed = _speedPresets(1)
+        Next
+    End Sub
+
+    Private Sub SetUploadTo40Percent(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            t.tMaxUploadSpeed = _speedPresets(2)
+        Next
+    End Sub
+
+    Private Sub SetUploadTo60Percent(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            t.tMaxUploadSpeed = _speedPresets(3)
+        Next
+    End Sub
+
+    Private Sub SetUploadTo80Percent(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            t.tMaxUploadSpeed = _speedPresets(4)
+        Next
+    End Sub
+
+    Private Sub SetUploadTo120Percent(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            t.tMaxUploadSpeed = _speedPresets(5)
+        Next
+    End Sub
+
+    Private Sub SetUploadTo140Percent(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            t.tMaxUploadSpeed = _speedPresets(6)
+        Next
+    End Sub
+
+    Private Sub SetUploadTo160Percent(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            t.tMaxUploadSpeed = _speedPresets(7)
+        Next
+    End Sub
+
+    Private Sub SetUploadTo200Percent(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            t.tMaxUploadSpeed = _speedPresets(8)
+        Next
+    End Sub
+
+    Private Sub SetUploadTo300Percent(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            t.tMaxUploadSpeed = _speedPresets(9)
+        Next
+    End Sub
+
+    Private Sub SetDownloadTo10Percent(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            t.tMaxDownloadSpeed = _speedPresets(10)
+        Next
+    End Sub
+
+    Private Sub SetDownloadTo20Percent(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            t.tMaxDownloadSpeed = _speedPresets(11)
+        Next
+    End Sub
+
+    Private Sub SetDownloadTo40Percent(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            t.tMaxDownloadSpeed = _speedPresets(12)
+        Next
+    End Sub
+
+    Private Sub SetDownloadTo60Percent(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            t.tMaxDownloadSpeed = _speedPresets(13)
+        Next
+    End Sub
+
+    Private Sub SetDownloadTo80Percent(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            t.tMaxDownloadSpeed = _speedPresets(14)
+        Next
+    End Sub
+
+    Private Sub SetDownloadTo120Percent(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            t.tMaxDownloadSpeed = _speedPresets(15)
+        Next
+    End Sub
+
+    Private Sub SetDownloadTo140Percent(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            t.tMaxDownloadSpeed = _speedPresets(16)
+        Next
+    End Sub
+
+    Private Sub SetDownloadTo160Percent(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            t.tMaxDownloadSpeed = _speedPresets(17)
+        Next
+    End Sub
+
+End Class
