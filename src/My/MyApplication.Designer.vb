@@ -9,7 +9,6 @@ Namespace My
             Me.EnableVisualStyles = True
             Me.SaveMySettingsOnExit = False
             Me.ShutDownStyle = Global.Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterMainFormCloses
-            Me.UseCompatibleTextRendering = True
         End Sub
 
     End Class
