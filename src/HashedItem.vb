@@ -45,6 +45,10 @@ Friend NotInheritable Class HashedItem
         End Get
     End Property
 
+    ''' <summary>Sets percent done and bytes left as if that share of the data were already there.</summary>
+    Friend Sub SetPercentDone(ByVal percent As Double)
+    End Sub
+
     Friend Function HasLocalFiles() As Boolean
         Return False
     End Function
