@@ -46,7 +46,7 @@ Friend Class ArchiveReader
     End Function
 
 
-    Private Function GetInfoHash() As SortedList
+    Friend Function GetInfoHash() As SortedList
         Return DirectCast(myHashTable(StringTable.Lookup(421081145)), SortedList)
     End Function
 
