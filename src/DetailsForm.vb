@@ -1,6 +1,30 @@
-''' <summary>SKELETON: the dialogs helper writes it.</summary>
-Friend NotInheritable Class DetailsForm
-    Inherits Form
+''' <summary>Shows one item; its announce URL may be edited, and OK applies it and saves the item.</summary>
+Partial Friend NotInheritable Class DetailsForm
+
+    Private myItem As HashedItem
+
     Friend Sub LoadItem(ByVal item As HashedItem)
+        myItem = item
+        labelName.Text = item.tName
+        labelHash.Text = item.tHash
+        labelSize.Text = SystemInfo.FormatByteSize(item.tSize, False)
+        labelPieceLength.Text = SystemInfo.FormatByteSize(CULng(item.Torrent.GetTimestamp()), False)
+        labelComment.Text = item.Torrent.GetOptionalText()
+        labelUploaded.Text = SystemInfo.FormatByteSize(item.tUploaded, False)
+        labelDownloaded.Text = SystemInfo.FormatByteSize(item.tDownloaded, False)
+        labelLeft.Text = SystemInfo.FormatByteSize(item.tTotalBytesLeft, False)
+        textBoxAnnounceUrl.Text = item.Torrent.GetEntryName()
+        listBoxTrackers.Items.Clear()
+        Try
+            listBoxTrackers.Items.AddRange(item.Torrent.GetItemTexts().ToArray())
+        Catch
+            ' GetItemTexts throws when the torrent has no announce-list: none are shown.
+        End Try
     End Sub
+
+    Private Sub mclOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mclOK.Click
+        myItem.Torrent.SetEntryName(textBoxAnnounceUrl.Text)
+        myItem.SaveState()
+    End Sub
+
 End Class

@@ -1,26 +1,50 @@
-''' <summary>SKELETON: the dialogs helper writes it.</summary>
-Friend NotInheritable Class SeedingLimitsForm
-    Inherits Form
-    Private ReadOnly myInfo As New Label(), myFirst As New TextBox(), mySecond As New TextBox(), myThird As New TextBox()
+''' <summary>
+''' Asks when the selected item stops: at a percent done, after a downloaded amount, after a time.
+''' 0 means no limit; a box the caller disabled reads 0.
+''' </summary>
+Partial Friend NotInheritable Class SeedingLimitsForm
+
     Friend Function GetInfoLabel() As Label
-        Return myInfo
+        Return labelInfo
     End Function
+
     Friend Function GetFirstLimitBox() As TextBox
-        Return myFirst
+        Return textBoxPercent
     End Function
+
     Friend Function GetSecondLimitBox() As TextBox
-        Return mySecond
+        Return textBoxBytes
     End Function
+
     Friend Function GetThirdLimitBox() As TextBox
-        Return myThird
+        Return textBoxMinutes
     End Function
+
     Friend Function GetFirstLimit() As Double
-        Return 0
+        If Not textBoxPercent.Enabled Then Return 0
+        Try
+            Return Math.Max(0, Math.Min(100, CDbl(textBoxPercent.Text)))
+        Catch
+            Return 0
+        End Try
     End Function
+
     Friend Function GetSecondLimit() As ULong
-        Return 0
+        If Not textBoxBytes.Enabled Then Return 0
+        Try
+            Return CULng(textBoxBytes.Text)
+        Catch
+            Return 0
+        End Try
     End Function
+
     Friend Function GetThirdLimit() As UInteger
-        Return 0
+        If Not textBoxMinutes.Enabled Then Return 0
+        Try
+            Return CUInt(textBoxMinutes.Text)
+        Catch
+            Return 0
+        End Try
     End Function
+
 End Class
