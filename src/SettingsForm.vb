@@ -580,4 +580,64 @@ Partial Friend Class SettingsForm
 #End Region
 
 
+#Region "Buttons"
+
+    ''' <summary>
+    ''' A key never set reads Nothing, and CBool of a Nothing string throws, so the switches Load
+    ''' reads with CBool start as False when no preset or Apply has stored them yet.
+    ''' </summary>
+    Public Sub New()
+        For Each id As Integer In {421082814, 421082773, 421082732, 421082689, 421082714, 421082628, 421083108, 421083121, 421083094, 421082856, 421082874, 421082833, 421082796, 421083019, 421082953, 421083332, 421083282, 421083622, 421083559, 421083568, 421083494, 421083531, 421083519, 421083467, 421083445}
+            If SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(id)) Is Nothing Then SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(id), CStr(False))
+        Next
+        InitializeComponent()
+    End Sub
+
+    ''' <summary>
+    ''' Stores every control under the key OnFormLoadLoadSettings reads it from, then saves.
+    ''' </summary>
+    Private Sub OnApplyClick(ByVal sender As Object, ByVal e As EventArgs)
+        Dim checks As New Dictionary(Of Integer, CheckBox) From {
+            {421082814, GetShowIconsCheck()}, {421082773, GetLogCheck()}, {421082732, GetUseProxyCheck()},
+            {421082689, GetVerboseCheck()}, {421082714, CheckBoxShowWafflesMethod}, {421082628, CheckBoxShowFlashMethod},
+            {421083108, GetDebugCheck()}, {421083121, CheckBoxShowConfirmationDelete}, {421083094, CheckBoxShowConfirmationExiting},
+            {421082856, CheckBoxShowLeftPanel}, {421082874, CheckBoxShowDetailsPanel}, {421082833, GetReadOnlyCheck()},
+            {421082796, GetHiddenCheck()}, {421082953, CheckBoxPortMapping}, {421083332, GetSecondaryToggleCheck()},
+            {421083282, GetRememberCheck()}, {421083622, GetEnableLoggingCheck()}, {421083559, GetCompactViewCheck()},
+            {421083568, GetAutoSaveCheck()}, {421083494, GetExtraOptionCheck()}, {421083531, GetSslCheck()},
+            {421083519, CheckBoxCloseToTray}, {421083467, GetCacheCheck()}, {421083445, CheckBoxShowHelp}}
+        For Each pair As KeyValuePair(Of Integer, CheckBox) In checks
+            SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(pair.Key), CStr(pair.Value.Checked))
+        Next
+
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083019), CStr(GetModeRadioOne.Checked))
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083061), CStr(GetRetryCountInput.Value))
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421082977), CStr(GetPortInput.Value))
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421082999), CStr(GetTimeoutInput.Value))
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083644), CStr(GetMaxEntriesInput.Value))
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421082116), TextBoxIpHostname.Text)
+        Dim radios As RadioButton() = {GetThemeRadioDark, GetThemeRadioLight, GetThemeRadioSystem, GetFontRadioSmall, GetFontRadioLarge}
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421082918), CStr(Math.Max(0, Array.FindIndex(radios, Function(r) r.Checked))))
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421082881), GetUserInput.Text)
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421082904), GetSearchBox.Text)
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083352), GetSecondaryTextInput.Text)
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083327), GetNameInput.Text)
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083249), GetKeyInput.Text)
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083230), GetSecondSizeInput.Text)
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083137), If(GetSortRadioCustom.Checked, GetFilterBox.Text, If(GetSortRadioDate.Checked, "100", "0")))
+        SettingsStore2.SettingsStore.Save()
+    End Sub
+
+
+    Private Sub OnCloseClick(ByVal sender As Object, ByVal e As EventArgs)
+        Close()
+    End Sub
+
+
+    Private Sub OnCleanClick(ByVal sender As Object, ByVal e As EventArgs)
+        GetReadmeTextBox.Clear()
+    End Sub
+
+#End Region
+
 End Class
