@@ -583,17 +583,6 @@ Partial Friend Class SettingsForm
 #Region "Buttons"
 
     ''' <summary>
-    ''' A key never set reads Nothing, and CBool of a Nothing string throws, so the switches Load
-    ''' reads with CBool start as False when no preset or Apply has stored them yet.
-    ''' </summary>
-    Public Sub New()
-        For Each id As Integer In {421082814, 421082773, 421082732, 421082689, 421082714, 421082628, 421083108, 421083121, 421083094, 421082856, 421082874, 421082833, 421082796, 421083019, 421082953, 421083332, 421083282, 421083622, 421083559, 421083568, 421083494, 421083531, 421083519, 421083467, 421083445}
-            If SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(id)) Is Nothing Then SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(id), CStr(False))
-        Next
-        InitializeComponent()
-    End Sub
-
-    ''' <summary>
     ''' Stores every control under the key OnFormLoadLoadSettings reads it from, then saves.
     ''' </summary>
     Private Sub OnApplyClick(ByVal sender As Object, ByVal e As EventArgs)

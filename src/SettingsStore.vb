@@ -13,7 +13,7 @@ Namespace SettingsStore2
 
     ''' <summary>
     ''' The program's settings: strings by key, kept in a bencoded file beside the program. A key
-    ''' never set reads Nothing.
+    ''' never set reads Nothing as an Object, which CBool, CDec and CUInt read as False or 0.
     ''' </summary>
     Friend NotInheritable Class SettingsStore
 
@@ -36,13 +36,13 @@ Namespace SettingsStore2
             End Try
         End Sub
 
-        Friend Shared Function GetValue(ByVal key As String) As String
+        Friend Shared Function GetValue(ByVal key As String) As Object
             If myValues Is Nothing Then Load()
             If Not myValues.Contains(key) Then Return Nothing
             Return Encoding.UTF8.GetString(DirectCast(myValues(key), Byte()))
         End Function
 
-        Friend Shared Function GetItemValue(ByVal key As String) As String
+        Friend Shared Function GetItemValue(ByVal key As String) As Object
             Return GetValue(key)
         End Function
 
