@@ -6,7 +6,7 @@ Partial Class MainForm
     ''' 20%, 40%, 60%, 80%, 120%, 140%, 160%, 200% and 300% of a base limit. The array must be sized
     ''' to at least 20 before ComputePresetSpeeds first runs, or the writes there throw.
     ''' </summary>
-    Private _speedPresets() As UInt32
+    Private _speedPresets(19) As UInt32
 
     Private Sub ValidateUploadLimit(ByVal sender As Object, ByVal e As EventArgs)
 
@@ -513,6 +513,18 @@ Partial Class MainForm
     Private Sub SetDownloadTo160Percent(ByVal sender As Object, ByVal e As EventArgs)
         For Each t As HashedItem In GetObjectListView().SelectedObjects
             t.tMaxDownloadSpeed = _speedPresets(17)
+        Next
+    End Sub
+
+    Private Sub SetDownloadTo200Percent(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            t.tMaxDownloadSpeed = _speedPresets(18)
+        Next
+    End Sub
+
+    Private Sub SetDownloadTo300Percent(ByVal sender As Object, ByVal e As EventArgs)
+        For Each t As HashedItem In GetObjectListView().SelectedObjects
+            t.tMaxDownloadSpeed = _speedPresets(19)
         Next
     End Sub
 
