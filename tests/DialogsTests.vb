@@ -57,11 +57,10 @@ Public Class DialogsTests
         item.tMaxDownloadSpeed = 4096
         item.tGradualSpeeds = True
         item.tTags = "linux"
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421082533), "False")
+        SettingsStore2.SettingsStore.Save()
         Dim main As MainForm = MyProviders.GetForms().MainForm
-        ' Until the main window's designer makes the list.
-        If main.GetObjectListView() Is Nothing Then main.ObjectListView = New BrightIdeasSoftware.FastObjectListView()
-        ' Mono's list view keeps a selection only once it has a handle.
-        main.GetObjectListView().CreateControl()
+        main.Show()
         main.GetObjectListView().SetObjects(New HashedItem() {item})
         main.GetObjectListView().Items(0).Selected = True
         Dim dialog As TorrentPropertiesForm = MyProviders.GetForms().TorrentPropertiesForm

@@ -26,7 +26,7 @@ Public Class MainFormTests
         SettingsStore.SetValue(L(421082533), "False")
         SettingsStore.SetValue(L(421083121), "False")
         SettingsStore.Save()
-        Dim f As New MainForm()
+        Dim f As MainForm = MyProviders.GetForms().MainForm
         f.Show()
         f.RefreshTimer.Enabled = False
         GlobalState.Session.Clear()

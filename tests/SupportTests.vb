@@ -117,6 +117,7 @@ Public Class SupportTests
         End Try
         Dim noFolder As New LanguagePickerForm()
         Dim shown As String = CloseMessageBoxDuring(Sub() noFolder.Show())
+        Directory.CreateDirectory(folder)
         Assert.Contains(StringTable.Lookup(421107319), shown)
         Assert.True(noFolder.IsDisposed)
     End Sub
