@@ -528,4 +528,88 @@ Partial Class MainForm
         Next
     End Sub
 
+
+    Private ReadOnly myStartTime As Date = Date.Now
+
+    Private Sub MainForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        SettingsStore2.SettingsStore.Load()
+        GlobalState.LoadSession()
+        GetObjectListView().SetObjects(GlobalState.Session)
+        Dim launches As UInteger = CUInt(Val(SettingsStore2.SettingsStore.GetValue("Launches"))) + 1UI
+        SettingsStore2.SettingsStore.SetValue("Launches", CStr(launches))
+        SettingsStore2.SettingsStore.Save()
+        My.Forms.StatsForm.SetLaunches(launches)
+        ' First run: the dialog's close button is disabled while 421082533 is true, so a preset must be picked.
+        If SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082533)) Is Nothing Then
+            SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421082533), "True")
+            My.Forms.DifficultyDialog.ShowDialog()
+            SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421082533), "False")
+            SettingsStore2.SettingsStore.Save()
+        End If
+        RefreshStatus(Nothing, Nothing)
+    End Sub
+
+    Private Sub MainForm_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        GlobalState.ShutdownSession()
+        SettingsStore2.SettingsStore.Save()
+    End Sub
+
+    Private Sub RefreshStatus(ByVal sender As Object, ByVal e As EventArgs)
+        GetObjectListView().RefreshObjects(GlobalState.Session)
+        Dim running As Integer = 0
+        Dim upSpeed, downSpeed, uploaded, downloaded As ULong
+        For Each t As HashedItem In GlobalState.Session
+            If Not t.IsPaused() Then running += 1
+            upSpeed += t.tCurrentUploadSpeed
+            downSpeed += t.tCurrentDownloadSpeed
+            uploaded += t.tUploaded
+            downloaded += t.tDownloaded
+        Next
+        StatusLabelOne.Text = "Torrents: " & GlobalState.Session.Count
+        StatusLabelTwo.Text = "Running: " & running
+        StatusLabelThree.Text = "Upload: " & SystemInfo.FormatByteSize(upSpeed, True)
+        StatusLabelFour.Text = "Download: " & SystemInfo.FormatByteSize(downSpeed, True)
+        StatusLabelFive.Text = "Uploaded: " & SystemInfo.FormatByteSize(uploaded, False) & ", downloaded: " & SystemInfo.FormatByteSize(downloaded, False)
+        My.Forms.StatsForm.SetRunningTime(CUInt((Date.Now - myStartTime).TotalSeconds))
+    End Sub
+
+    Private Sub AddTorrents(ByVal sender As Object, ByVal e As EventArgs)
+        My.Forms.AddTorrentWizardForm.ShowDialog()
+        GetObjectListView().SetObjects(GlobalState.Session)
+    End Sub
+
+    Private Sub SaveTorrentAs(ByVal sender As Object, ByVal e As EventArgs)
+        Dim item As HashedItem = GetObjectListView().SelectedObject
+        If item Is Nothing Then Return
+        Using dialog As New SaveFileDialog() With {.Filter = "Torrent files|*.torrent", .FileName = item.tName & ".torrent"}
+            If dialog.ShowDialog() = DialogResult.OK Then item.Torrent.Save(dialog.FileName)
+        End Using
+    End Sub
+
+    ''' <summary>Shows the selection's limits; where the selected items differ, the mixed text or Indeterminate.</summary>
+    Private Sub ShowSelectionLimits(ByVal sender As Object, ByVal e As EventArgs)
+        Dim mixed As String = StringTable.Lookup(421105869)
+        Dim up, down, upLabel, downLabel As String
+        up = String.Empty : down = String.Empty : upLabel = String.Empty : downLabel = String.Empty
+        Dim gradual As CheckState = CheckState.Unchecked
+        If GetObjectListView().SelectedObjects.Count > 0 Then
+            Dim first As HashedItem = GetObjectListView().SelectedObjects(0)
+            up = CStr(first.tMaxUploadSpeed)
+            down = CStr(first.tMaxDownloadSpeed)
+            upLabel = SystemInfo.FormatByteSize(first.tMaxUploadSpeed, True)
+            downLabel = SystemInfo.FormatByteSize(first.tMaxDownloadSpeed, True)
+            If first.tGradualSpeeds Then gradual = CheckState.Checked
+            For Each t As HashedItem In GetObjectListView().SelectedObjects
+                If t.tMaxUploadSpeed <> first.tMaxUploadSpeed Then up = mixed : upLabel = String.Empty
+                If t.tMaxDownloadSpeed <> first.tMaxDownloadSpeed Then down = mixed : downLabel = String.Empty
+                If t.tGradualSpeeds <> first.tGradualSpeeds Then gradual = CheckState.Indeterminate
+            Next
+        End If
+        GetUploadLimitBox().Text = up
+        GetUploadLimitLabel().Text = upLabel
+        GetDownloadLimitBox().Text = down
+        GetDownloadLimitLabel().Text = downLabel
+        GetGradualSpeedCheckBox().CheckState = gradual
+        GetApplyLimitsButton().Enabled = False
+    End Sub
 End Class
