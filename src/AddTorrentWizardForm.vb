@@ -122,24 +122,12 @@ Partial Friend NotInheritable Class AddTorrentWizardForm
         If EmulationsListView.SelectedObject IsNot Nothing Then myEmulation = EmulationsListView.SelectedObject
     End Sub
 
-    ''' <summary>The SettingsForm rule: empty is 0, above the cap is the cap, not a number is 0.</summary>
-    Private Shared Function LimitSpeed(ByVal box As TextBox, ByVal equals As Label, ByVal cap As UInt32) As UInt32
-        If box.Text = Nothing Then box.Text = 0
-        Try
-            If CULng(box.Text) > cap Then box.Text = cap
-        Catch
-            box.Text = 0
-        End Try
-        equals.Text = SystemInfo.FormatByteSize(CULng(box.Text), True)
-        Return CUInt(box.Text)
-    End Function
-
     Private Sub OnUploadSpeedLeave(ByVal sender As Object, ByVal e As EventArgs) Handles UploadSpeedTextBox.Leave
-        LimitSpeed(UploadSpeedTextBox, UploadSpeedEqualsLabel, Limits.FirstSizeLimit)
+        Limits.LimitSpeed(UploadSpeedTextBox, UploadSpeedEqualsLabel, Limits.FirstSizeLimit)
     End Sub
 
     Private Sub OnDownloadSpeedLeave(ByVal sender As Object, ByVal e As EventArgs) Handles DownloadSpeedTextBox.Leave
-        LimitSpeed(DownloadSpeedTextBox, DownloadSpeedEqualsLabel, Limits.SecondSizeLimit)
+        Limits.LimitSpeed(DownloadSpeedTextBox, DownloadSpeedEqualsLabel, Limits.SecondSizeLimit)
     End Sub
 
     Private Sub OnProxyAuthenticationChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ProxyAuthenticationCheckBox.CheckedChanged
@@ -166,8 +154,8 @@ Partial Friend NotInheritable Class AddTorrentWizardForm
 
     ''' <summary>Adds a paused item for every loaded torrent the session does not hold yet.</summary>
     Private Sub OnFinishClick(ByVal sender As Object, ByVal e As EventArgs) Handles FinishLink.Click
-        Dim upload As UInt32 = LimitSpeed(UploadSpeedTextBox, UploadSpeedEqualsLabel, Limits.FirstSizeLimit)
-        Dim download As UInt32 = LimitSpeed(DownloadSpeedTextBox, DownloadSpeedEqualsLabel, Limits.SecondSizeLimit)
+        Dim upload As UInt32 = Limits.LimitSpeed(UploadSpeedTextBox, UploadSpeedEqualsLabel, Limits.FirstSizeLimit)
+        Dim download As UInt32 = Limits.LimitSpeed(DownloadSpeedTextBox, DownloadSpeedEqualsLabel, Limits.SecondSizeLimit)
         Dim proxy As Integer = Array.FindIndex(ProxyRadios(), Function(radio) radio.Checked)
         For Each row As TorrentRow In myRows
             If row.Reader Is Nothing Then Continue For

@@ -57,6 +57,17 @@ Friend NotInheritable Class Limits
     Friend Const FirstSizeLimit As UInt32 = MaxUploadSpeed
     Friend Const SecondSizeLimit As UInt32 = MaxDownloadSpeed
 
+    ''' <summary>The rule of the speed boxes: empty or not a number is 0, above the cap is the cap.</summary>
+    Friend Shared Function LimitSpeed(ByVal box As TextBox, ByVal equals As Label, ByVal cap As UInt32) As UInt32
+        Try
+            If CULng(box.Text) > cap Then box.Text = cap
+        Catch
+            box.Text = 0
+        End Try
+        equals.Text = SystemInfo.FormatByteSize(CULng(box.Text), True)
+        Return CUInt(box.Text)
+    End Function
+
     Friend NotInheritable Class ConnectionContext
         Friend ReadOnly Item As HashedItem
         Friend ReadOnly Request As String

@@ -27,18 +27,8 @@ Partial Friend NotInheritable Class TorrentPropertiesForm
     End Sub
 
     Private Sub ValidateSpeeds(ByVal sender As Object, ByVal e As EventArgs) Handles textBoxUploadSpeed.Leave, textBoxDownloadSpeed.Leave
-        ClampSpeed(textBoxUploadSpeed, labelUploadSpeedEquals, Limits.MaxUploadSpeed)
-        ClampSpeed(textBoxDownloadSpeed, labelDownloadSpeedEquals, Limits.MaxDownloadSpeed)
-    End Sub
-
-    ''' <summary>As the main window's limit boxes: empty or not a number gives 0, above the cap gives the cap.</summary>
-    Private Shared Sub ClampSpeed(ByVal box As TextBox, ByVal equals As Label, ByVal max As UInt32)
-        Try
-            If CULng(box.Text) > max Then box.Text = max
-        Catch
-            box.Text = 0
-        End Try
-        equals.Text = SystemInfo.FormatByteSize(CULng(box.Text), True)
+        Limits.LimitSpeed(textBoxUploadSpeed, labelUploadSpeedEquals, Limits.MaxUploadSpeed)
+        Limits.LimitSpeed(textBoxDownloadSpeed, labelDownloadSpeedEquals, Limits.MaxDownloadSpeed)
     End Sub
 
 End Class
