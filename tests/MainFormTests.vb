@@ -1,7 +1,6 @@
 Imports System.Security.Cryptography
 Imports SettingsStore2
 
-' Tests marked "engine" pass only once HashedItem runs items (Start/Pause/Resume, Verify, SaveState, LoadSession).
 Public Class MainFormTests
 
     Private Shared ReadOnly P300 As UInteger() = {30, 60, 120, 180, 240, 360, 420, 480, 600, 900}
@@ -77,7 +76,7 @@ Public Class MainFormTests
     End Function
 
     <Fact>
-    Public Sub MenuFollowsSelectionAndLabelsPresets() ' engine (running items)
+    Public Sub MenuFollowsSelectionAndLabelsPresets()
         Dim running = NewItem(200, 400), paused = NewItem(300, 600)
         running.Start()
         Using f = Open(running, paused)
@@ -110,7 +109,7 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub StartPauseResumeVerifyActOnTheSelection() ' engine
+    Public Sub StartPauseResumeVerifyActOnTheSelection()
         Dim a = NewItem(1, 1), b = NewItem(1, 1)
         Using f = Open(a, b)
             Pick(f, 0, 1)
@@ -127,7 +126,7 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub RemoveTakesRunningItemsAfterConfirmation() ' engine (the Yes half)
+    Public Sub RemoveTakesRunningItemsAfterConfirmation()
         Dim a = NewItem(1, 1), b = NewItem(1, 1)
         a.Start()
         Using f = Open(a, b)
@@ -184,7 +183,7 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub PropertiesAndSeedingLimitsAfterYes() ' engine and dialogs
+    Public Sub PropertiesAndSeedingLimitsAfterYes()
         Dim a = NewItem(777, 777)
         a.Start()
         Using f = Open(a)
@@ -278,7 +277,7 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub StartLoadsCountsAndAsksDifficultyFirst() ' engine (the session)
+    Public Sub StartLoadsCountsAndAsksDifficultyFirst()
         Dim saved = NewItem(1, 1)
         saved.SaveState()
         GlobalState.Session.Clear()
@@ -297,7 +296,7 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub ExitShutsDownAndSaves() ' engine (the session)
+    Public Sub ExitShutsDownAndSaves()
         Dim a = NewItem(1, 1)
         Dim f = Open(a)
         SettingsStore.SetValue("Launches", "42")
