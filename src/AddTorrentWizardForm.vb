@@ -17,16 +17,8 @@ Partial Friend NotInheritable Class AddTorrentWizardForm
     Private myEmulation As EmulationEntry
     Private myPercentDone As Double
 
-    Private Shared Function Setting(ByVal key As Integer) As String
+    Private Shared Function Setting(ByVal key As Integer) As Object
         Return SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(key))
-    End Function
-
-    Private Shared Function SettingFlag(ByVal key As Integer) As Boolean
-        Try
-            Return CBool(Setting(key))
-        Catch
-            Return False
-        End Try
     End Function
 
     Private Function ProxyRadios() As RadioButton()
@@ -52,7 +44,7 @@ Partial Friend NotInheritable Class AddTorrentWizardForm
         DownloadSpeedTextBox.Text = Setting(421083230)
         OnUploadSpeedLeave(Nothing, Nothing)
         OnDownloadSpeedLeave(Nothing, Nothing)
-        GradualIncreaseCheckBox.Checked = SettingFlag(421083282)
+        GradualIncreaseCheckBox.Checked = CBool(Setting(421083282))
         Try
             myPercentDone = CDbl(Setting(421083137))
         Catch
@@ -63,7 +55,7 @@ Partial Friend NotInheritable Class AddTorrentWizardForm
         Dim proxy As Integer
         If Not Integer.TryParse(Setting(421082918), proxy) OrElse proxy < 0 OrElse proxy > 4 Then proxy = 0
         ProxyRadios()(proxy).Checked = True
-        ProxyAuthenticationCheckBox.Checked = SettingFlag(421083332)
+        ProxyAuthenticationCheckBox.Checked = CBool(Setting(421083332))
         ProxyUsernameTextBox.Text = Setting(421083352)
         ProxyPasswordTextBox.Text = Setting(421083327)
         OnProxyAuthenticationChanged(Nothing, Nothing)
