@@ -29,13 +29,15 @@ Public Class SupportTests
     End Function
 
     <Fact>
-    Public Sub AboutShowsVersionAndShowsALinkThatCannotOpen()
+    Public Sub AboutShowsVersionALinkThatCannotOpenAndItsCloseButton()
         Dim about As New AboutForm()
         about.Show()
         Dim version As Version = Reflection.Assembly.GetEntryAssembly().GetName().Version
         Assert.EndsWith(version.Major & StringTable.Lookup(421075599) & version.Minor & StringTable.Lookup(421075599) & version.Build, about.TitleLabel.Text)
         Dim text As String = CloseMessageBoxDuring(Sub() about.LinkIcons.GetType().GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(about.LinkIcons, {New LinkLabelLinkClickedEventArgs(about.LinkIcons.Links(0))}))
         Assert.Contains("www.famfamfam.com", text)
+        Dim shown As Rectangle = about.RectangleToClient(about.CloseButton.RectangleToScreen(about.CloseButton.ClientRectangle))
+        Assert.True(about.ClientRectangle.Contains(shown), shown.ToString())
         about.CloseButton.PerformClick()
         Assert.True(about.IsDisposed)
     End Sub
