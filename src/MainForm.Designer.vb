@@ -139,6 +139,9 @@ Partial NotInheritable Class MainForm
         Me.MenuItemEleven.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RenameMenuItem, Me.HelpMenuItem, Me.AboutMenuItem, Me.SettingsMenuItem, Me.ZoomMenuItem, Me.NextMenuItem, Me.PreviousMenuItem, Me.SelectAllMenuItem, Me.InvertMenuItem, Me.MoveMenuItem})
         Me.MenuItemTwelve.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DownloadPresetItem1, Me.DeleteMenuItem, Me.UndoMenuItem, Me.RedoMenuItem, Me.PinMenuItem, Me.UnpinMenuItem, Me.LockMenuItem, Me.SpareItem, Me.DownloadPresetItem9, Me.DownloadPresetItem10})
         Me.ImportMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItemEleven, Me.MenuItemTwelve})
+        For Each preset As System.Windows.Forms.ToolStripItem In Me.MenuItemEleven.DropDownItems.Cast(Of System.Windows.Forms.ToolStripItem)().Concat(Me.MenuItemTwelve.DropDownItems.Cast(Of System.Windows.Forms.ToolStripItem)())
+            AddHandler preset.Click, AddressOf ShowSelectionLimits
+        Next
         Me.ContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItemFourteen, Me.ContextMenuItem, Me.SecondaryMenuItem, Me.MenuItemThirteen, Me.MenuItemFifteen, Me.ImportMenuItem, Me.MenuItemSeventeen, Me.MenuItemEighteen, Me.MenuItemSixteen, Me.MenuItemNineteen})
         Me.ContextMenu.Name = "ContextMenu"
         AddHandler Me.ContextMenu.Opening, AddressOf UpdateMenuState

@@ -297,6 +297,7 @@ Partial Class MainForm
                     ' after it is applied.
                     DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).ApplyProperties(CType(MyProviders.GetForms().TorrentPropertiesForm().GetProperties().Clone(), SortedList))
                     DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).SaveState()
+                    ShowSelectionLimits(sender, e)
 
                 End If
             End If

@@ -203,6 +203,29 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub PresetsAndPropertiesRefreshTheLimitBoxesSoApplyKeepsThem()
+        Dim a = NewItem(300, 600)
+        a.Start()
+        Using f = Open(a)
+            Pick(f, 0)
+            MenuShows(f)
+            f.MenuItemEleven.DropDownItems(9).PerformClick()
+            Assert.Equal({"900", SystemInfo.FormatByteSize(900, True), "600"}, {f.UploadLimitBox.Text, f.UploadLimitLabel.Text, f.DownloadLimitBox.Text})
+            f.DownloadLimitBox.Text = "7"
+            f.ApplyLimitsButton.PerformClick()
+            Assert.Equal({900UI, 7UI}, {a.tMaxUploadSpeed, a.tMaxDownloadSpeed})
+            Answering(Sub() f.MenuItemSeventeen.PerformClick(), Press("Yes"), Sub(d)
+                DirectCast(d, TorrentPropertiesForm).textBoxUploadSpeed.Text = "1234"
+                d.DialogResult = DialogResult.OK
+            End Sub)
+            Assert.Equal("1234", f.UploadLimitBox.Text)
+            f.DownloadLimitBox.Text = "8"
+            f.ApplyLimitsButton.PerformClick()
+            Assert.Equal({1234UI, 8UI}, {a.tMaxUploadSpeed, a.tMaxDownloadSpeed})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DetailsRefreshTheListOnOk()
         Dim a = NewItem(1, 1)
         Using f = Open(a)
