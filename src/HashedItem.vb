@@ -121,14 +121,19 @@ Friend NotInheritable Class HashedItem
         tStatus = "Paused"
     End Sub
 
+    ''' <summary>Runs the item; one not started in this run is started, so the tracker hears of it.</summary>
     Friend Sub [Resume]()
+        If Not myStarted Then
+            Start()
+            Return
+        End If
         myPaused = False
         tStatus = "Running"
     End Sub
 
     Friend Sub Start()
-        [Resume]()
         myStarted = True
+        [Resume]()
         mySecondsRunning = 0
         Announce("started")
     End Sub

@@ -135,6 +135,21 @@ Public Class EngineTests
     End Sub
 
     <Fact>
+    Public Sub ResumeOfANewItemAnnouncesStartedOnceAndShutdownStopped()
+        Using tracker As New FakeTracker()
+            Dim item = MakeItem(tracker.Port)
+            item.Resume()
+            Assert.False(item.IsPaused())
+            Assert.Contains("&event=started", tracker.NextRequest())
+            item.Pause()
+            item.Resume()
+            item.Shutdown()
+            Assert.Contains("&event=stopped", tracker.NextRequest())
+            Assert.Null(tracker.NextRequest(500))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ShutdownAnnouncesStopped()
         Using tracker As New FakeTracker()
             Dim item = MakeItem(tracker.Port)
