@@ -552,7 +552,6 @@ Partial Class MainForm
 
     Private Sub MainForm_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
         GlobalState.ShutdownSession()
-        SettingsStore2.SettingsStore.Save()
     End Sub
 
     Private Sub RefreshStatus(ByVal sender As Object, ByVal e As EventArgs)
