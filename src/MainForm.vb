@@ -235,13 +235,11 @@ Partial Class MainForm
         End If
 
         ' Items are gathered first and removed in a second pass, so the session is never changed
-        ' while the selection is being walked. Only items that are not paused are collected.
+        ' while the selection is being walked. Paused items are collected too.
         Dim ce As HashedItemCollection = New HashedItemCollection()
 
         For Each t As HashedItem In GetObjectListView().SelectedObjects
-            If t.IsPaused() = False Then
-                ce.AddItem(t)
-            End If
+            ce.AddItem(t)
         Next
 
         For Each t As HashedItem In ce

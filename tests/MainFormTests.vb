@@ -126,16 +126,16 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
-    Public Sub RemoveTakesRunningItemsAfterConfirmation()
-        Dim a = NewItem(1, 1), b = NewItem(1, 1)
+    Public Sub RemoveTakesTheSelectedItemsRunningOrPausedAfterConfirmation()
+        Dim a = NewItem(1, 1), b = NewItem(1, 1), c = NewItem(1, 1)
         a.Start()
-        Using f = Open(a, b)
+        Using f = Open(a, b, c)
             SettingsStore.SetValue(L(421083121), "True")
             Pick(f, 0, 1)
             Answering(Sub() f.MenuItemThirteen.PerformClick(), Press("No"))
-            Assert.Equal(2, f.ObjectListView.Items.Count)
+            Assert.Equal(3, f.ObjectListView.Items.Count)
             Answering(Sub() f.ToolButtonFive.PerformClick(), Press("Yes"))
-            Assert.Same(b, f.ObjectListView.Items.Cast(Of ListViewItem)().Single().Tag)
+            Assert.Same(c, f.ObjectListView.Items.Cast(Of ListViewItem)().Single().Tag)
             Assert.Equal("Torrents: 1", f.StatusLabelOne.Text)
         End Using
     End Sub
