@@ -173,7 +173,9 @@ Friend Class ArchiveReader
 
         Dim file As SortedList
         Dim fileList As ArrayList = DirectCast(allInfoSection(StringTable.Lookup(421081352)), ArrayList)
-        ' An empty list leaves the total unchanged.
+        ' The total starts again at 0, so a second Load does not add to the first one's; an empty
+        ' list gives 0.
+        myTotalTorrentSize = 0
         For Each file In fileList
             myTotalTorrentSize += CType(file(StringTable.Lookup(421081559)), ULong)
         Next file

@@ -236,7 +236,9 @@ Partial Friend NotInheritable Class GradientButton
     Private Sub renderNormalState(ByVal graphics As System.Drawing.Graphics)
         ' Clipping to the rounded path keeps the square fill from showing past the corners. The
         ' clip is reset before the border so the stroke is not cut by its own outline.
-        graphics.Clip = New Region(getRoundedRectPath(ClientRectangle.X, ClientRectangle.Y, ClientRectangle.Width - 1, ClientRectangle.Height - 1, 2))
+        Using clipPath As Drawing2D.GraphicsPath = getRoundedRectPath(ClientRectangle.X, ClientRectangle.Y, ClientRectangle.Width - 1, ClientRectangle.Height - 1, 2), clipRegion As New Region(clipPath)
+            graphics.Clip = clipRegion
+        End Using
         Dim topRect As Rectangle = Me.ClientRectangle
         ' This splits the face the same way as the hot state. For example, a client height of 25
         ' gives CInt(12.5) = 12, so the top is 13 and the bottom is 12.
@@ -253,10 +255,10 @@ Partial Friend NotInheritable Class GradientButton
 
         graphics.ResetClip()
 
-        Using borderPen As New Pen(Color.FromArgb(197, 197, 197))
+        Using borderPen As New Pen(Color.FromArgb(197, 197, 197)), borderPath As Drawing2D.GraphicsPath = getRoundedRectPath(ClientRectangle.X, ClientRectangle.Y, ClientRectangle.Width - 1, ClientRectangle.Height - 1, 2)
             ' The path uses Width - 1 and Height - 1 so the right and bottom strokes land on the
             ' last pixel column and row inside the client area.
-            graphics.DrawPath(borderPen, getRoundedRectPath(ClientRectangle.X, ClientRectangle.Y, ClientRectangle.Width - 1, ClientRectangle.Height - 1, 2))
+            graphics.DrawPath(borderPen, borderPath)
         End Using
     End Sub
 
@@ -281,15 +283,17 @@ Partial Friend NotInheritable Class GradientButton
     ''' <param name="graphics">The graphics to use.</param>
     ''' ====================================================================================================================
     Private Sub renderPressedState(ByVal graphics As System.Drawing.Graphics)
-        graphics.Clip = New Region(getRoundedRectPath(ClientRectangle.X, ClientRectangle.Y, ClientRectangle.Width - 1, ClientRectangle.Height - 1, 2))
+        Using clipPath As Drawing2D.GraphicsPath = getRoundedRectPath(ClientRectangle.X, ClientRectangle.Y, ClientRectangle.Width - 1, ClientRectangle.Height - 1, 2), clipRegion As New Region(clipPath)
+            graphics.Clip = clipRegion
+        End Using
         Using br As New SolidBrush(Color.FromArgb(230, 233, 236))
             graphics.FillRectangle(br, New Rectangle(0, 0, ClientRectangle.Width - 1, ClientRectangle.Height - 1))
         End Using
 
         graphics.ResetClip()
 
-        Using borderPen As New Pen(Color.FromArgb(200, 203, 206))
-            graphics.DrawPath(borderPen, getRoundedRectPath(ClientRectangle.X, ClientRectangle.Y, ClientRectangle.Width - 1, ClientRectangle.Height - 1, 2))
+        Using borderPen As New Pen(Color.FromArgb(200, 203, 206)), borderPath As Drawing2D.GraphicsPath = getRoundedRectPath(ClientRectangle.X, ClientRectangle.Y, ClientRectangle.Width - 1, ClientRectangle.Height - 1, 2)
+            graphics.DrawPath(borderPen, borderPath)
         End Using
     End Sub
 
@@ -300,15 +304,17 @@ Partial Friend NotInheritable Class GradientButton
     ''' <param name="graphics">The graphics to use.</param>
     ''' ====================================================================================================================
     Private Sub renderDisabledState(ByVal graphics As System.Drawing.Graphics)
-        graphics.Clip = New Region(getRoundedRectPath(ClientRectangle.X, ClientRectangle.Y, ClientRectangle.Width - 1, ClientRectangle.Height - 1, 2))
+        Using clipPath As Drawing2D.GraphicsPath = getRoundedRectPath(ClientRectangle.X, ClientRectangle.Y, ClientRectangle.Width - 1, ClientRectangle.Height - 1, 2), clipRegion As New Region(clipPath)
+            graphics.Clip = clipRegion
+        End Using
         Using br As New SolidBrush(Color.FromArgb(250, 250, 250))
             graphics.FillRectangle(br, New Rectangle(0, 0, ClientRectangle.Width - 1, ClientRectangle.Height - 1))
         End Using
 
         graphics.ResetClip()
 
-        Using borderPen As New Pen(Color.FromArgb(230, 230, 230))
-            graphics.DrawPath(borderPen, getRoundedRectPath(ClientRectangle.X, ClientRectangle.Y, ClientRectangle.Width - 1, ClientRectangle.Height - 1, 2))
+        Using borderPen As New Pen(Color.FromArgb(230, 230, 230)), borderPath As Drawing2D.GraphicsPath = getRoundedRectPath(ClientRectangle.X, ClientRectangle.Y, ClientRectangle.Width - 1, ClientRectangle.Height - 1, 2)
+            graphics.DrawPath(borderPen, borderPath)
         End Using
     End Sub
 

@@ -182,13 +182,13 @@ Friend NotInheritable Class LanguagePickerForm
 
     ''' <summary>
     ''' Invalid Base64 throws FormatException, and bytes that are not an image throw
-    ''' ArgumentException.
+    ''' ArgumentException. The returned copy no longer needs the stream, which is closed here.
     ''' </summary>
     Private Function GetBitmapFromBase64(base64string As String) As Bitmap
 
-        Using reader As New MemoryStream(Convert.FromBase64String(base64string))
+        Using reader As New MemoryStream(Convert.FromBase64String(base64string)), streamed As New Bitmap(reader)
 
-            Return New Bitmap(reader)
+            Return New Bitmap(streamed)
 
         End Using
 

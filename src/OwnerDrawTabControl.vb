@@ -133,6 +133,7 @@ Friend NotInheritable Class OwnerDrawTabControl
         PaintTabBorder(e.Graphics, index, path)
         PaintTabText(e.Graphics, index)
         PaintTabImage(e.Graphics, index)
+        path.Dispose()
 
     End Sub
 
@@ -148,13 +149,16 @@ Friend NotInheritable Class OwnerDrawTabControl
         Dim BgBrush As Brush = New SolidBrush(Color.FromArgb(230, 230, 230))
 
         If index = Me.SelectedIndex Then
+            BgBrush.Dispose()
             BgBrush = New SolidBrush(SystemColors.ControlLightLight)
         End If
 
         graphics.FillPath(BgBrush, path)
 
         'rounded highlight
-        graphics.Clip = New Region(New Rectangle(0, 0, Me.Width, CInt(Me.ItemSize.Height / 2) + 4))
+        Using clipRegion As New Region(New Rectangle(0, 0, Me.Width, CInt(Me.ItemSize.Height / 2) + 4))
+            graphics.Clip = clipRegion
+        End Using
         Using tabBgBrush As New SolidBrush(Color.FromArgb(175, Color.White))
             graphics.FillPath(tabBgBrush, path)
         End Using
@@ -208,15 +212,14 @@ Friend NotInheritable Class OwnerDrawTabControl
             tabBounds.Width -= 16
         End If
 
-        Using stringFormat As New StringFormat
+        Using stringFormat As New StringFormat, boldFont As Font = If(Me.SelectedIndex = index, New Font(Me.Font, FontStyle.Bold), Nothing)
 
             stringFormat.Alignment = StringAlignment.Center
             stringFormat.LineAlignment = StringAlignment.Center
             stringFormat.Trimming = StringTrimming.EllipsisCharacter
 
-            Dim tabFont As Font = Me.Font
-
-            If Me.SelectedIndex = index Then tabFont = New Font(tabFont, FontStyle.Bold)
+            ' The selected tab's bold font is made per paint and disposed with the format.
+            Dim tabFont As Font = If(boldFont, Me.Font)
 
             If index = 0 Then
 
