@@ -107,6 +107,8 @@ Friend Class ArchiveReader
     Friend Sub Load(ByVal filepath As String)
 
         myHashTable = DirectCast(ArchiveIo.ReadFile(filepath), SortedList)
+        ' A file that names no encoding is read as 1252, even after an earlier Load named one.
+        myEncoding = Encoding.GetEncoding(1252)
         ProcessTorrent()
     End Sub
 
