@@ -107,7 +107,9 @@ Friend Class ArchiveReader
     Friend Sub Load(ByVal filepath As String)
 
         myHashTable = DirectCast(ArchiveIo.ReadFile(filepath), SortedList)
-        ' A file that names no encoding is read as 1252, even after an earlier Load named one.
+        ' Each Load starts afresh: the total from 0, and a file that names no encoding is read as
+        ' 1252 even after an earlier Load named one.
+        myTotalTorrentSize = 0
         myEncoding = Encoding.GetEncoding(1252)
         ProcessTorrent()
     End Sub
@@ -175,9 +177,7 @@ Friend Class ArchiveReader
 
         Dim file As SortedList
         Dim fileList As ArrayList = DirectCast(allInfoSection(StringTable.Lookup(421081352)), ArrayList)
-        ' The total starts again at 0, so a second Load does not add to the first one's; an empty
-        ' list gives 0.
-        myTotalTorrentSize = 0
+        ' An empty list leaves the total unchanged.
         For Each file In fileList
             myTotalTorrentSize += CType(file(StringTable.Lookup(421081559)), ULong)
         Next file
