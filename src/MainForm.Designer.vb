@@ -19,78 +19,78 @@ Partial NotInheritable Class MainForm
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Me.MainMenu = New System.Windows.Forms.MenuStrip()
-        Me.MenuItemOne = New System.Windows.Forms.ToolStripMenuItem("File")
-        Me.MenuItemTwo = New System.Windows.Forms.ToolStripMenuItem("Add torrents...", Nothing, AddressOf AddTorrents)
-        Me.MenuItemThree = New System.Windows.Forms.ToolStripMenuItem("Exit", Nothing, Sub() Close())
-        Me.MenuItemFour = New System.Windows.Forms.ToolStripMenuItem("Tools")
-        Me.MenuItemFive = New System.Windows.Forms.ToolStripMenuItem("Settings...", Nothing, Sub() My.Forms.SettingsForm.ShowDialog())
-        Me.MenuItemSix = New System.Windows.Forms.ToolStripMenuItem("Language...", Nothing, Sub() My.Forms.LanguagePickerForm.ShowDialog())
-        Me.MenuItemSeven = New System.Windows.Forms.ToolStripMenuItem("Difficulty...", Nothing, Sub() My.Forms.DifficultyDialog.ShowDialog())
-        Me.MenuItemEight = New System.Windows.Forms.ToolStripMenuItem("Help")
-        Me.MenuItemNine = New System.Windows.Forms.ToolStripMenuItem("Statistics...", Nothing, Sub() My.Forms.StatsForm.ShowDialog())
-        Me.MenuItemTen = New System.Windows.Forms.ToolStripMenuItem("About...", Nothing, Sub() My.Forms.AboutForm.ShowDialog())
+        Me.FileMenuItem = New System.Windows.Forms.ToolStripMenuItem("File")
+        Me.AddTorrentsMenuItem = New System.Windows.Forms.ToolStripMenuItem("Add torrents...", Nothing, AddressOf AddTorrents)
+        Me.ExitMenuItem = New System.Windows.Forms.ToolStripMenuItem("Exit", Nothing, Sub() Close())
+        Me.ToolsMenuItem = New System.Windows.Forms.ToolStripMenuItem("Tools")
+        Me.SettingsMenuItem = New System.Windows.Forms.ToolStripMenuItem("Settings...", Nothing, Sub() My.Forms.SettingsForm.ShowDialog())
+        Me.LanguageMenuItem = New System.Windows.Forms.ToolStripMenuItem("Language...", Nothing, Sub() My.Forms.LanguagePickerForm.ShowDialog())
+        Me.DifficultyMenuItem = New System.Windows.Forms.ToolStripMenuItem("Difficulty...", Nothing, Sub() My.Forms.DifficultyDialog.ShowDialog())
+        Me.HelpMenuItem = New System.Windows.Forms.ToolStripMenuItem("Help")
+        Me.StatisticsMenuItem = New System.Windows.Forms.ToolStripMenuItem("Statistics...", Nothing, Sub() My.Forms.StatsForm.ShowDialog())
+        Me.AboutMenuItem = New System.Windows.Forms.ToolStripMenuItem("About...", Nothing, Sub() My.Forms.AboutForm.ShowDialog())
         Me.ToolBar = New System.Windows.Forms.ToolStrip()
-        Me.ToolButtonOne = New System.Windows.Forms.ToolStripButton("Add", Nothing, AddressOf AddTorrents)
+        Me.AddToolButton = New System.Windows.Forms.ToolStripButton("Add", Nothing, AddressOf AddTorrents)
         Me.SeparatorOne = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolButtonTwo = New System.Windows.Forms.ToolStripButton("Start", Nothing, AddressOf StartSelected)
-        Me.ToolButtonThree = New System.Windows.Forms.ToolStripButton("Pause", Nothing, AddressOf PauseSelected)
-        Me.ToolButtonFour = New System.Windows.Forms.ToolStripButton("Resume", Nothing, AddressOf ResumeSelected)
+        Me.StartToolButton = New System.Windows.Forms.ToolStripButton("Start", Nothing, AddressOf StartSelected)
+        Me.PauseToolButton = New System.Windows.Forms.ToolStripButton("Pause", Nothing, AddressOf PauseSelected)
+        Me.ResumeToolButton = New System.Windows.Forms.ToolStripButton("Resume", Nothing, AddressOf ResumeSelected)
         Me.SeparatorTwo = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolButtonFive = New System.Windows.Forms.ToolStripButton("Remove", Nothing, AddressOf RemoveSelectedTorrents)
-        Me.ToolButtonSix = New System.Windows.Forms.ToolStripButton("Verify", Nothing, AddressOf VerifySelected)
+        Me.RemoveToolButton = New System.Windows.Forms.ToolStripButton("Remove", Nothing, AddressOf RemoveSelectedTorrents)
+        Me.VerifyToolButton = New System.Windows.Forms.ToolStripButton("Verify", Nothing, AddressOf VerifySelected)
         Me.ContextMenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.MenuItemFourteen = New System.Windows.Forms.ToolStripMenuItem("Start", Nothing, AddressOf StartSelected)
-        Me.ContextMenuItem = New System.Windows.Forms.ToolStripMenuItem("Pause", Nothing, AddressOf PauseSelected)
-        Me.SecondaryMenuItem = New System.Windows.Forms.ToolStripMenuItem("Resume", Nothing, AddressOf ResumeSelected)
-        Me.MenuItemThirteen = New System.Windows.Forms.ToolStripMenuItem("Remove", Nothing, AddressOf RemoveSelectedTorrents)
-        Me.MenuItemFifteen = New System.Windows.Forms.ToolStripMenuItem("Verify", Nothing, AddressOf VerifySelected)
-        Me.ImportMenuItem = New System.Windows.Forms.ToolStripMenuItem("Speed")
-        Me.MenuItemEleven = New System.Windows.Forms.ToolStripMenuItem("Upload")
-        Me.RenameMenuItem = New System.Windows.Forms.ToolStripMenuItem("10%", Nothing, AddressOf SetUploadTo10Percent)
-        Me.HelpMenuItem = New System.Windows.Forms.ToolStripMenuItem("20%", Nothing, AddressOf SetUploadTo20Percent)
-        Me.AboutMenuItem = New System.Windows.Forms.ToolStripMenuItem("40%", Nothing, AddressOf SetUploadTo40Percent)
-        Me.SettingsMenuItem = New System.Windows.Forms.ToolStripMenuItem("60%", Nothing, AddressOf SetUploadTo60Percent)
-        Me.ZoomMenuItem = New System.Windows.Forms.ToolStripMenuItem("80%", Nothing, AddressOf SetUploadTo80Percent)
-        Me.NextMenuItem = New System.Windows.Forms.ToolStripMenuItem("120%", Nothing, AddressOf SetUploadTo120Percent)
-        Me.PreviousMenuItem = New System.Windows.Forms.ToolStripMenuItem("140%", Nothing, AddressOf SetUploadTo140Percent)
-        Me.SelectAllMenuItem = New System.Windows.Forms.ToolStripMenuItem("160%", Nothing, AddressOf SetUploadTo160Percent)
-        Me.InvertMenuItem = New System.Windows.Forms.ToolStripMenuItem("200%", Nothing, AddressOf SetUploadTo200Percent)
-        Me.MoveMenuItem = New System.Windows.Forms.ToolStripMenuItem("300%", Nothing, AddressOf SetUploadTo300Percent)
-        Me.MenuItemTwelve = New System.Windows.Forms.ToolStripMenuItem("Download")
-        Me.DownloadPresetItem1 = New System.Windows.Forms.ToolStripMenuItem("10%", Nothing, AddressOf SetDownloadTo10Percent)
-        Me.DeleteMenuItem = New System.Windows.Forms.ToolStripMenuItem("20%", Nothing, AddressOf SetDownloadTo20Percent)
-        Me.UndoMenuItem = New System.Windows.Forms.ToolStripMenuItem("40%", Nothing, AddressOf SetDownloadTo40Percent)
-        Me.RedoMenuItem = New System.Windows.Forms.ToolStripMenuItem("60%", Nothing, AddressOf SetDownloadTo60Percent)
-        Me.PinMenuItem = New System.Windows.Forms.ToolStripMenuItem("80%", Nothing, AddressOf SetDownloadTo80Percent)
-        Me.UnpinMenuItem = New System.Windows.Forms.ToolStripMenuItem("120%", Nothing, AddressOf SetDownloadTo120Percent)
-        Me.LockMenuItem = New System.Windows.Forms.ToolStripMenuItem("140%", Nothing, AddressOf SetDownloadTo140Percent)
-        Me.SpareItem = New System.Windows.Forms.ToolStripMenuItem("160%", Nothing, AddressOf SetDownloadTo160Percent)
-        Me.DownloadPresetItem9 = New System.Windows.Forms.ToolStripMenuItem("200%", Nothing, AddressOf SetDownloadTo200Percent)
-        Me.DownloadPresetItem10 = New System.Windows.Forms.ToolStripMenuItem("300%", Nothing, AddressOf SetDownloadTo300Percent)
-        Me.MenuItemSeventeen = New System.Windows.Forms.ToolStripMenuItem("Properties...", Nothing, AddressOf EditTorrentProperties)
-        Me.MenuItemEighteen = New System.Windows.Forms.ToolStripMenuItem("Seeding limits...", Nothing, AddressOf EditSeedingLimits)
-        Me.MenuItemSixteen = New System.Windows.Forms.ToolStripMenuItem("Details...", Nothing, AddressOf ShowTorrentDetails)
-        Me.MenuItemNineteen = New System.Windows.Forms.ToolStripMenuItem("Save torrent as...", Nothing, AddressOf SaveTorrentAs)
-        Me.SplitterOne = New System.Windows.Forms.SplitContainer()
+        Me.StartMenuItem = New System.Windows.Forms.ToolStripMenuItem("Start", Nothing, AddressOf StartSelected)
+        Me.PauseMenuItem = New System.Windows.Forms.ToolStripMenuItem("Pause", Nothing, AddressOf PauseSelected)
+        Me.ResumeMenuItem = New System.Windows.Forms.ToolStripMenuItem("Resume", Nothing, AddressOf ResumeSelected)
+        Me.RemoveMenuItem = New System.Windows.Forms.ToolStripMenuItem("Remove", Nothing, AddressOf RemoveSelectedTorrents)
+        Me.VerifyMenuItem = New System.Windows.Forms.ToolStripMenuItem("Verify", Nothing, AddressOf VerifySelected)
+        Me.SpeedMenuItem = New System.Windows.Forms.ToolStripMenuItem("Speed")
+        Me.UploadSpeedMenuItem = New System.Windows.Forms.ToolStripMenuItem("Upload")
+        Me.Upload10PercentMenuItem = New System.Windows.Forms.ToolStripMenuItem("10%", Nothing, AddressOf SetUploadTo10Percent)
+        Me.Upload20PercentMenuItem = New System.Windows.Forms.ToolStripMenuItem("20%", Nothing, AddressOf SetUploadTo20Percent)
+        Me.Upload40PercentMenuItem = New System.Windows.Forms.ToolStripMenuItem("40%", Nothing, AddressOf SetUploadTo40Percent)
+        Me.Upload60PercentMenuItem = New System.Windows.Forms.ToolStripMenuItem("60%", Nothing, AddressOf SetUploadTo60Percent)
+        Me.Upload80PercentMenuItem = New System.Windows.Forms.ToolStripMenuItem("80%", Nothing, AddressOf SetUploadTo80Percent)
+        Me.Upload120PercentMenuItem = New System.Windows.Forms.ToolStripMenuItem("120%", Nothing, AddressOf SetUploadTo120Percent)
+        Me.Upload140PercentMenuItem = New System.Windows.Forms.ToolStripMenuItem("140%", Nothing, AddressOf SetUploadTo140Percent)
+        Me.Upload160PercentMenuItem = New System.Windows.Forms.ToolStripMenuItem("160%", Nothing, AddressOf SetUploadTo160Percent)
+        Me.Upload200PercentMenuItem = New System.Windows.Forms.ToolStripMenuItem("200%", Nothing, AddressOf SetUploadTo200Percent)
+        Me.Upload300PercentMenuItem = New System.Windows.Forms.ToolStripMenuItem("300%", Nothing, AddressOf SetUploadTo300Percent)
+        Me.DownloadSpeedMenuItem = New System.Windows.Forms.ToolStripMenuItem("Download")
+        Me.Download10PercentMenuItem = New System.Windows.Forms.ToolStripMenuItem("10%", Nothing, AddressOf SetDownloadTo10Percent)
+        Me.Download20PercentMenuItem = New System.Windows.Forms.ToolStripMenuItem("20%", Nothing, AddressOf SetDownloadTo20Percent)
+        Me.Download40PercentMenuItem = New System.Windows.Forms.ToolStripMenuItem("40%", Nothing, AddressOf SetDownloadTo40Percent)
+        Me.Download60PercentMenuItem = New System.Windows.Forms.ToolStripMenuItem("60%", Nothing, AddressOf SetDownloadTo60Percent)
+        Me.Download80PercentMenuItem = New System.Windows.Forms.ToolStripMenuItem("80%", Nothing, AddressOf SetDownloadTo80Percent)
+        Me.Download120PercentMenuItem = New System.Windows.Forms.ToolStripMenuItem("120%", Nothing, AddressOf SetDownloadTo120Percent)
+        Me.Download140PercentMenuItem = New System.Windows.Forms.ToolStripMenuItem("140%", Nothing, AddressOf SetDownloadTo140Percent)
+        Me.Download160PercentMenuItem = New System.Windows.Forms.ToolStripMenuItem("160%", Nothing, AddressOf SetDownloadTo160Percent)
+        Me.Download200PercentMenuItem = New System.Windows.Forms.ToolStripMenuItem("200%", Nothing, AddressOf SetDownloadTo200Percent)
+        Me.Download300PercentMenuItem = New System.Windows.Forms.ToolStripMenuItem("300%", Nothing, AddressOf SetDownloadTo300Percent)
+        Me.PropertiesMenuItem = New System.Windows.Forms.ToolStripMenuItem("Properties...", Nothing, AddressOf EditTorrentProperties)
+        Me.SeedingLimitsMenuItem = New System.Windows.Forms.ToolStripMenuItem("Seeding limits...", Nothing, AddressOf EditSeedingLimits)
+        Me.DetailsMenuItem = New System.Windows.Forms.ToolStripMenuItem("Details...", Nothing, AddressOf ShowTorrentDetails)
+        Me.SaveTorrentAsMenuItem = New System.Windows.Forms.ToolStripMenuItem("Save torrent as...", Nothing, AddressOf SaveTorrentAs)
+        Me.MainSplitter = New System.Windows.Forms.SplitContainer()
         Me.ObjectListView = New BrightIdeasSoftware.FastObjectListView()
-        Me.ColumnOne = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tName", .Text = "Name", .Width = 200}
-        Me.ColumnTwo = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tStatus", .Text = "Status", .Width = 80}
-        Me.ColumnThree = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tSize", .Text = "Size", .Width = 80}
-        Me.ColumnFour = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tPercentDone", .Text = "Done %", .Width = 60}
-        Me.ColumnFive = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tUploaded", .Text = "Uploaded", .Width = 80}
-        Me.ColumnSix = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tDownloaded", .Text = "Downloaded", .Width = 80}
-        Me.ColumnSeven = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tCurrentUploadSpeed", .Text = "Upload speed", .Width = 80}
-        Me.ColumnEight = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tCurrentDownloadSpeed", .Text = "Download speed", .Width = 80}
-        Me.ColumnNine = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tMaxUploadSpeed", .Text = "Upload limit", .Width = 80}
-        Me.ColumnTen = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tMaxDownloadSpeed", .Text = "Download limit", .Width = 80}
-        Me.ColumnEleven = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tTags", .Text = "Tags", .Width = 80}
-        Me.ColumnTwelve = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tEmulation", .Text = "Emulation", .Width = 80}
-        Me.ColumnThirteen = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tTrackerMessage", .Text = "Tracker message", .Width = 120}
-        Me.ColumnFourteen = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tAnnounceUrl", .Text = "Announce URL", .Width = 150}
-        Me.ColumnFifteen = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tTotalBytesLeft", .Text = "Bytes left", .Width = 80}
-        Me.ColumnSixteen = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tHash", .Text = "Hash", .Width = 250}
-        Me.CustomItem = New OwnerDrawTabControl()
-        Me.TabPage = New System.Windows.Forms.TabPage("Speed limits")
+        Me.NameColumn = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tName", .Text = "Name", .Width = 200}
+        Me.StatusColumn = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tStatus", .Text = "Status", .Width = 80}
+        Me.SizeColumn = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tSize", .Text = "Size", .Width = 80}
+        Me.PercentDoneColumn = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tPercentDone", .Text = "Done %", .Width = 60}
+        Me.UploadedColumn = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tUploaded", .Text = "Uploaded", .Width = 80}
+        Me.DownloadedColumn = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tDownloaded", .Text = "Downloaded", .Width = 80}
+        Me.UploadSpeedColumn = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tCurrentUploadSpeed", .Text = "Upload speed", .Width = 80}
+        Me.DownloadSpeedColumn = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tCurrentDownloadSpeed", .Text = "Download speed", .Width = 80}
+        Me.UploadLimitColumn = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tMaxUploadSpeed", .Text = "Upload limit", .Width = 80}
+        Me.DownloadLimitColumn = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tMaxDownloadSpeed", .Text = "Download limit", .Width = 80}
+        Me.TagsColumn = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tTags", .Text = "Tags", .Width = 80}
+        Me.EmulationColumn = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tEmulation", .Text = "Emulation", .Width = 80}
+        Me.TrackerMessageColumn = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tTrackerMessage", .Text = "Tracker message", .Width = 120}
+        Me.AnnounceUrlColumn = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tAnnounceUrl", .Text = "Announce URL", .Width = 150}
+        Me.BytesLeftColumn = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tTotalBytesLeft", .Text = "Bytes left", .Width = 80}
+        Me.HashColumn = New BrightIdeasSoftware.OLVColumn() With {.AspectName = "tHash", .Text = "Hash", .Width = 250}
+        Me.LimitsTabControl = New OwnerDrawTabControl()
+        Me.SpeedLimitsTabPage = New System.Windows.Forms.TabPage("Speed limits")
         Dim UploadCaption As New System.Windows.Forms.Label() With {.Text = "Upload limit (B/s)", .Location = New System.Drawing.Point(8, 11), .AutoSize = True}
         Dim DownloadCaption As New System.Windows.Forms.Label() With {.Text = "Download limit (B/s)", .Location = New System.Drawing.Point(8, 39), .AutoSize = True}
         Me.UploadLimitBox = New System.Windows.Forms.TextBox()
@@ -100,55 +100,55 @@ Partial NotInheritable Class MainForm
         Me.GradualSpeedCheckBox = New System.Windows.Forms.CheckBox()
         Me.ApplyLimitsButton = New GradientButton()
         Me.StatusBar = New System.Windows.Forms.StatusStrip()
-        Me.StatusLabelOne = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.StatusLabelTwo = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.StatusLabelThree = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.StatusLabelFour = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.StatusLabelFive = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.TorrentsStatusLabel = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.RunningStatusLabel = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.UploadStatusLabel = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.DownloadStatusLabel = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.TransferredStatusLabel = New System.Windows.Forms.ToolStripStatusLabel()
         Me.RefreshTimer = New System.Windows.Forms.Timer(Me.components)
         Me.TrayIcon = New System.Windows.Forms.NotifyIcon(Me.components)
         Me.Icons = New System.Windows.Forms.ImageList(Me.components)
         Me.MainMenu.SuspendLayout()
         Me.ToolBar.SuspendLayout()
         Me.ContextMenu.SuspendLayout()
-        Me.SplitterOne.Panel1.SuspendLayout()
-        Me.SplitterOne.Panel2.SuspendLayout()
-        Me.SplitterOne.SuspendLayout()
-        Me.CustomItem.SuspendLayout()
-        Me.TabPage.SuspendLayout()
+        Me.MainSplitter.Panel1.SuspendLayout()
+        Me.MainSplitter.Panel2.SuspendLayout()
+        Me.MainSplitter.SuspendLayout()
+        Me.LimitsTabControl.SuspendLayout()
+        Me.SpeedLimitsTabPage.SuspendLayout()
         Me.StatusBar.SuspendLayout()
         Me.SuspendLayout()
         '
         'MainMenu
         '
-        Me.MenuItemOne.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItemTwo, Me.MenuItemThree})
-        Me.MenuItemFour.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItemFive, Me.MenuItemSix, Me.MenuItemSeven})
-        Me.MenuItemEight.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItemNine, Me.MenuItemTen})
-        Me.MainMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItemOne, Me.MenuItemFour, Me.MenuItemEight})
+        Me.FileMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddTorrentsMenuItem, Me.ExitMenuItem})
+        Me.ToolsMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SettingsMenuItem, Me.LanguageMenuItem, Me.DifficultyMenuItem})
+        Me.HelpMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StatisticsMenuItem, Me.AboutMenuItem})
+        Me.MainMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenuItem, Me.ToolsMenuItem, Me.HelpMenuItem})
         Me.MainMenu.Name = "MainMenu"
         Me.MainMenu.TabIndex = 0
         '
         'ToolBar
         '
-        Me.ToolBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolButtonOne, Me.SeparatorOne, Me.ToolButtonTwo, Me.ToolButtonThree, Me.ToolButtonFour, Me.SeparatorTwo, Me.ToolButtonFive, Me.ToolButtonSix})
+        Me.ToolBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddToolButton, Me.SeparatorOne, Me.StartToolButton, Me.PauseToolButton, Me.ResumeToolButton, Me.SeparatorTwo, Me.RemoveToolButton, Me.VerifyToolButton})
         Me.ToolBar.Name = "ToolBar"
         Me.ToolBar.TabIndex = 1
         '
         'ContextMenu
         '
-        Me.MenuItemEleven.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RenameMenuItem, Me.HelpMenuItem, Me.AboutMenuItem, Me.SettingsMenuItem, Me.ZoomMenuItem, Me.NextMenuItem, Me.PreviousMenuItem, Me.SelectAllMenuItem, Me.InvertMenuItem, Me.MoveMenuItem})
-        Me.MenuItemTwelve.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DownloadPresetItem1, Me.DeleteMenuItem, Me.UndoMenuItem, Me.RedoMenuItem, Me.PinMenuItem, Me.UnpinMenuItem, Me.LockMenuItem, Me.SpareItem, Me.DownloadPresetItem9, Me.DownloadPresetItem10})
-        Me.ImportMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItemEleven, Me.MenuItemTwelve})
-        For Each preset As System.Windows.Forms.ToolStripItem In Me.MenuItemEleven.DropDownItems.Cast(Of System.Windows.Forms.ToolStripItem)().Concat(Me.MenuItemTwelve.DropDownItems.Cast(Of System.Windows.Forms.ToolStripItem)())
+        Me.UploadSpeedMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Upload10PercentMenuItem, Me.Upload20PercentMenuItem, Me.Upload40PercentMenuItem, Me.Upload60PercentMenuItem, Me.Upload80PercentMenuItem, Me.Upload120PercentMenuItem, Me.Upload140PercentMenuItem, Me.Upload160PercentMenuItem, Me.Upload200PercentMenuItem, Me.Upload300PercentMenuItem})
+        Me.DownloadSpeedMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Download10PercentMenuItem, Me.Download20PercentMenuItem, Me.Download40PercentMenuItem, Me.Download60PercentMenuItem, Me.Download80PercentMenuItem, Me.Download120PercentMenuItem, Me.Download140PercentMenuItem, Me.Download160PercentMenuItem, Me.Download200PercentMenuItem, Me.Download300PercentMenuItem})
+        Me.SpeedMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.UploadSpeedMenuItem, Me.DownloadSpeedMenuItem})
+        For Each preset As System.Windows.Forms.ToolStripItem In Me.UploadSpeedMenuItem.DropDownItems.Cast(Of System.Windows.Forms.ToolStripItem)().Concat(Me.DownloadSpeedMenuItem.DropDownItems.Cast(Of System.Windows.Forms.ToolStripItem)())
             AddHandler preset.Click, AddressOf ShowSelectionLimits
         Next
-        Me.ContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuItemFourteen, Me.ContextMenuItem, Me.SecondaryMenuItem, Me.MenuItemThirteen, Me.MenuItemFifteen, Me.ImportMenuItem, Me.MenuItemSeventeen, Me.MenuItemEighteen, Me.MenuItemSixteen, Me.MenuItemNineteen})
+        Me.ContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StartMenuItem, Me.PauseMenuItem, Me.ResumeMenuItem, Me.RemoveMenuItem, Me.VerifyMenuItem, Me.SpeedMenuItem, Me.PropertiesMenuItem, Me.SeedingLimitsMenuItem, Me.DetailsMenuItem, Me.SaveTorrentAsMenuItem})
         Me.ContextMenu.Name = "ContextMenu"
         AddHandler Me.ContextMenu.Opening, AddressOf UpdateMenuState
         '
         'ObjectListView
         '
-        Me.ObjectListView.AllColumns.AddRange(New BrightIdeasSoftware.OLVColumn() {Me.ColumnOne, Me.ColumnTwo, Me.ColumnThree, Me.ColumnFour, Me.ColumnFive, Me.ColumnSix, Me.ColumnSeven, Me.ColumnEight, Me.ColumnNine, Me.ColumnTen, Me.ColumnEleven, Me.ColumnTwelve, Me.ColumnThirteen, Me.ColumnFourteen, Me.ColumnFifteen, Me.ColumnSixteen})
+        Me.ObjectListView.AllColumns.AddRange(New BrightIdeasSoftware.OLVColumn() {Me.NameColumn, Me.StatusColumn, Me.SizeColumn, Me.PercentDoneColumn, Me.UploadedColumn, Me.DownloadedColumn, Me.UploadSpeedColumn, Me.DownloadSpeedColumn, Me.UploadLimitColumn, Me.DownloadLimitColumn, Me.TagsColumn, Me.EmulationColumn, Me.TrackerMessageColumn, Me.AnnounceUrlColumn, Me.BytesLeftColumn, Me.HashColumn})
         Me.ObjectListView.Columns.AddRange(Me.ObjectListView.AllColumns.ToArray())
         Me.ObjectListView.ContextMenuStrip = Me.ContextMenu
         Me.ObjectListView.Dock = System.Windows.Forms.DockStyle.Fill
@@ -201,37 +201,37 @@ Partial NotInheritable Class MainForm
         Me.ApplyLimitsButton.SetText("Apply")
         AddHandler Me.ApplyLimitsButton.Click, AddressOf ApplySpeedLimits
         '
-        'TabPage
+        'SpeedLimitsTabPage
         '
-        Me.TabPage.BackColor = System.Drawing.Color.FromArgb(CType(CType(250, Byte), Integer), CType(CType(250, Byte), Integer), CType(CType(250, Byte), Integer))
-        Me.TabPage.Controls.AddRange(New System.Windows.Forms.Control() {UploadCaption, Me.UploadLimitBox, Me.UploadLimitLabel, DownloadCaption, Me.DownloadLimitBox, Me.DownloadLimitLabel, Me.GradualSpeedCheckBox, Me.ApplyLimitsButton})
-        Me.TabPage.ImageKey = String.Empty
-        Me.TabPage.Name = "TabPage"
+        Me.SpeedLimitsTabPage.BackColor = System.Drawing.Color.FromArgb(CType(CType(250, Byte), Integer), CType(CType(250, Byte), Integer), CType(CType(250, Byte), Integer))
+        Me.SpeedLimitsTabPage.Controls.AddRange(New System.Windows.Forms.Control() {UploadCaption, Me.UploadLimitBox, Me.UploadLimitLabel, DownloadCaption, Me.DownloadLimitBox, Me.DownloadLimitLabel, Me.GradualSpeedCheckBox, Me.ApplyLimitsButton})
+        Me.SpeedLimitsTabPage.ImageKey = String.Empty
+        Me.SpeedLimitsTabPage.Name = "SpeedLimitsTabPage"
         '
-        'CustomItem
+        'LimitsTabControl
         '
-        Me.CustomItem.Controls.Add(Me.TabPage)
-        Me.CustomItem.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.CustomItem.ItemSize = New System.Drawing.Size(110, 15)
-        Me.CustomItem.SizeMode = System.Windows.Forms.TabSizeMode.Fixed
-        Me.CustomItem.Name = "CustomItem"
-        Me.CustomItem.TabIndex = 0
+        Me.LimitsTabControl.Controls.Add(Me.SpeedLimitsTabPage)
+        Me.LimitsTabControl.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.LimitsTabControl.ItemSize = New System.Drawing.Size(110, 15)
+        Me.LimitsTabControl.SizeMode = System.Windows.Forms.TabSizeMode.Fixed
+        Me.LimitsTabControl.Name = "LimitsTabControl"
+        Me.LimitsTabControl.TabIndex = 0
         '
-        'SplitterOne
+        'MainSplitter
         '
-        Me.SplitterOne.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.SplitterOne.FixedPanel = System.Windows.Forms.FixedPanel.Panel2
-        Me.SplitterOne.Name = "SplitterOne"
-        Me.SplitterOne.Orientation = System.Windows.Forms.Orientation.Horizontal
-        Me.SplitterOne.Panel1.Controls.Add(Me.ObjectListView)
-        Me.SplitterOne.Panel2.Controls.Add(Me.CustomItem)
-        Me.SplitterOne.Size = New System.Drawing.Size(900, 503)
-        Me.SplitterOne.SplitterDistance = 340
-        Me.SplitterOne.TabIndex = 2
+        Me.MainSplitter.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.MainSplitter.FixedPanel = System.Windows.Forms.FixedPanel.Panel2
+        Me.MainSplitter.Name = "MainSplitter"
+        Me.MainSplitter.Orientation = System.Windows.Forms.Orientation.Horizontal
+        Me.MainSplitter.Panel1.Controls.Add(Me.ObjectListView)
+        Me.MainSplitter.Panel2.Controls.Add(Me.LimitsTabControl)
+        Me.MainSplitter.Size = New System.Drawing.Size(900, 503)
+        Me.MainSplitter.SplitterDistance = 340
+        Me.MainSplitter.TabIndex = 2
         '
         'StatusBar
         '
-        Me.StatusBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.StatusLabelOne, Me.StatusLabelTwo, Me.StatusLabelThree, Me.StatusLabelFour, Me.StatusLabelFive})
+        Me.StatusBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TorrentsStatusLabel, Me.RunningStatusLabel, Me.UploadStatusLabel, Me.DownloadStatusLabel, Me.TransferredStatusLabel})
         Me.StatusBar.Name = "StatusBar"
         Me.StatusBar.TabIndex = 3
         '
@@ -250,7 +250,7 @@ Partial NotInheritable Class MainForm
         '
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(250, Byte), Integer), CType(CType(250, Byte), Integer), CType(CType(250, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(900, 600)
-        Me.Controls.Add(Me.SplitterOne)
+        Me.Controls.Add(Me.MainSplitter)
         Me.Controls.Add(Me.ToolBar)
         Me.Controls.Add(Me.MainMenu)
         Me.Controls.Add(Me.StatusBar)
@@ -265,12 +265,12 @@ Partial NotInheritable Class MainForm
         Me.ToolBar.ResumeLayout(False)
         Me.ToolBar.PerformLayout()
         Me.ContextMenu.ResumeLayout(False)
-        Me.SplitterOne.Panel1.ResumeLayout(False)
-        Me.SplitterOne.Panel2.ResumeLayout(False)
-        Me.SplitterOne.ResumeLayout(False)
-        Me.CustomItem.ResumeLayout(False)
-        Me.TabPage.ResumeLayout(False)
-        Me.TabPage.PerformLayout()
+        Me.MainSplitter.Panel1.ResumeLayout(False)
+        Me.MainSplitter.Panel2.ResumeLayout(False)
+        Me.MainSplitter.ResumeLayout(False)
+        Me.LimitsTabControl.ResumeLayout(False)
+        Me.SpeedLimitsTabPage.ResumeLayout(False)
+        Me.SpeedLimitsTabPage.PerformLayout()
         Me.StatusBar.ResumeLayout(False)
         Me.StatusBar.PerformLayout()
         Me.ResumeLayout(False)
@@ -278,13 +278,13 @@ Partial NotInheritable Class MainForm
     End Sub
 
     Friend WithEvents ContextMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents ContextMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SecondaryMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PauseMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ResumeMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ObjectListView As BrightIdeasSoftware.FastObjectListView
-    Friend WithEvents ColumnOne As BrightIdeasSoftware.OLVColumn
+    Friend WithEvents NameColumn As BrightIdeasSoftware.OLVColumn
     Friend WithEvents TrayIcon As System.Windows.Forms.NotifyIcon
     Friend WithEvents RefreshTimer As System.Windows.Forms.Timer
-    Friend WithEvents ColumnTwo As BrightIdeasSoftware.OLVColumn
+    Friend WithEvents StatusColumn As BrightIdeasSoftware.OLVColumn
     Friend WithEvents ButtonOne As GradientButton
     Friend WithEvents ButtonTwo As GradientButton
     Friend WithEvents ButtonThree As GradientButton
@@ -292,126 +292,126 @@ Partial NotInheritable Class MainForm
     Friend WithEvents ButtonFive As GradientButton
     Friend WithEvents ButtonSix As GradientButton
     Friend WithEvents MainMenu As System.Windows.Forms.MenuStrip
-    Friend WithEvents MenuItemOne As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MenuItemTwo As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MenuItemThree As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MenuItemFour As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SplitterOne As System.Windows.Forms.SplitContainer
-    Friend WithEvents MenuItemFive As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MenuItemSix As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MenuItemSeven As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MenuItemEight As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MenuItemNine As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CustomItem As OwnerDrawTabControl
-    Friend WithEvents TabPage As System.Windows.Forms.TabPage
+    Friend WithEvents FileMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddTorrentsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MainSplitter As System.Windows.Forms.SplitContainer
+    Friend WithEvents SettingsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LanguageMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DifficultyMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatisticsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LimitsTabControl As OwnerDrawTabControl
+    Friend WithEvents SpeedLimitsTabPage As System.Windows.Forms.TabPage
     Friend WithEvents Icons As System.Windows.Forms.ImageList
-    Friend WithEvents MenuItemTen As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MenuItemEleven As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UploadSpeedMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SplitterTwo As System.Windows.Forms.SplitContainer
     Friend WithEvents SplitterThree As System.Windows.Forms.SplitContainer
     Friend WithEvents ToolBar As System.Windows.Forms.ToolStrip
-    Friend WithEvents ToolButtonOne As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolButtonTwo As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolButtonThree As System.Windows.Forms.ToolStripButton
+    Friend WithEvents AddToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents StartToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PauseToolButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents SeparatorOne As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolButtonFour As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolButtonFive As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolButtonSix As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ResumeToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents RemoveToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents VerifyToolButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents SeparatorTwo As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents MenuItemTwelve As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MenuItemThirteen As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MenuItemFourteen As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MenuItemFifteen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DownloadSpeedMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemoveMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StartMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VerifyMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents StatusBar As System.Windows.Forms.StatusStrip
-    Friend WithEvents StatusLabelOne As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents StatusLabelTwo As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents StatusLabelThree As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents StatusLabelFour As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents StatusLabelFive As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents MenuItemSixteen As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ColumnThree As BrightIdeasSoftware.OLVColumn
-    Friend WithEvents ColumnFour As BrightIdeasSoftware.OLVColumn
-    Friend WithEvents ColumnFive As BrightIdeasSoftware.OLVColumn
-    Friend WithEvents ColumnSix As BrightIdeasSoftware.OLVColumn
-    Friend WithEvents ColumnSeven As BrightIdeasSoftware.OLVColumn
-    Friend WithEvents ColumnEight As BrightIdeasSoftware.OLVColumn
-    Friend WithEvents ColumnNine As BrightIdeasSoftware.OLVColumn
-    Friend WithEvents ColumnTen As BrightIdeasSoftware.OLVColumn
-    Friend WithEvents ColumnEleven As BrightIdeasSoftware.OLVColumn
-    Friend WithEvents ColumnTwelve As BrightIdeasSoftware.OLVColumn
-    Friend WithEvents ColumnThirteen As BrightIdeasSoftware.OLVColumn
-    Friend WithEvents ColumnFourteen As BrightIdeasSoftware.OLVColumn
-    Friend WithEvents ColumnFifteen As BrightIdeasSoftware.OLVColumn
-    Friend WithEvents ColumnSixteen As BrightIdeasSoftware.OLVColumn
-    Friend WithEvents MenuItemSeventeen As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MenuItemEighteen As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MenuItemNineteen As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ImportMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TorrentsStatusLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents RunningStatusLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents UploadStatusLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents DownloadStatusLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents TransferredStatusLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents DetailsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeColumn As BrightIdeasSoftware.OLVColumn
+    Friend WithEvents PercentDoneColumn As BrightIdeasSoftware.OLVColumn
+    Friend WithEvents UploadedColumn As BrightIdeasSoftware.OLVColumn
+    Friend WithEvents DownloadedColumn As BrightIdeasSoftware.OLVColumn
+    Friend WithEvents UploadSpeedColumn As BrightIdeasSoftware.OLVColumn
+    Friend WithEvents DownloadSpeedColumn As BrightIdeasSoftware.OLVColumn
+    Friend WithEvents UploadLimitColumn As BrightIdeasSoftware.OLVColumn
+    Friend WithEvents DownloadLimitColumn As BrightIdeasSoftware.OLVColumn
+    Friend WithEvents TagsColumn As BrightIdeasSoftware.OLVColumn
+    Friend WithEvents EmulationColumn As BrightIdeasSoftware.OLVColumn
+    Friend WithEvents TrackerMessageColumn As BrightIdeasSoftware.OLVColumn
+    Friend WithEvents AnnounceUrlColumn As BrightIdeasSoftware.OLVColumn
+    Friend WithEvents BytesLeftColumn As BrightIdeasSoftware.OLVColumn
+    Friend WithEvents HashColumn As BrightIdeasSoftware.OLVColumn
+    Friend WithEvents PropertiesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeedingLimitsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveTorrentAsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpeedMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents UploadLimitBox As System.Windows.Forms.TextBox
     Friend WithEvents UploadLimitLabel As System.Windows.Forms.Label
     Friend WithEvents DownloadLimitBox As System.Windows.Forms.TextBox
     Friend WithEvents DownloadLimitLabel As System.Windows.Forms.Label
     Friend WithEvents GradualSpeedCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents ApplyLimitsButton As GradientButton
-    Friend WithEvents RenameMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents HelpMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents AboutMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SettingsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ZoomMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents NextMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PreviousMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SelectAllMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents InvertMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MoveMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DownloadPresetItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DeleteMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents UndoMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents RedoMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PinMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents UnpinMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents LockMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SpareItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DownloadPresetItem9 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DownloadPresetItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Upload10PercentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Upload20PercentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Upload40PercentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Upload60PercentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Upload80PercentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Upload120PercentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Upload140PercentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Upload160PercentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Upload200PercentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Upload300PercentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Download10PercentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Download20PercentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Download40PercentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Download60PercentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Download80PercentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Download120PercentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Download140PercentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Download160PercentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Download200PercentMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Download300PercentMenuItem As System.Windows.Forms.ToolStripMenuItem
 
-    Friend Function GetContextMenuItem() As System.Windows.Forms.ToolStripMenuItem
-        Return ContextMenuItem
+    Friend Function GetPauseMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return PauseMenuItem
     End Function
 
-    Friend Function GetSecondaryMenuItem() As System.Windows.Forms.ToolStripMenuItem
-        Return SecondaryMenuItem
+    Friend Function GetResumeMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return ResumeMenuItem
     End Function
 
-    Friend Function GetMenuItemThirteen() As System.Windows.Forms.ToolStripMenuItem
-        Return MenuItemThirteen
+    Friend Function GetRemoveMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return RemoveMenuItem
     End Function
 
-    Friend Function GetMenuItemFourteen() As System.Windows.Forms.ToolStripMenuItem
-        Return MenuItemFourteen
+    Friend Function GetStartMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return StartMenuItem
     End Function
 
-    Friend Function GetMenuItemFifteen() As System.Windows.Forms.ToolStripMenuItem
-        Return MenuItemFifteen
+    Friend Function GetVerifyMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return VerifyMenuItem
     End Function
 
-    Friend Function GetMenuItemSixteen() As System.Windows.Forms.ToolStripMenuItem
-        Return MenuItemSixteen
+    Friend Function GetDetailsMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return DetailsMenuItem
     End Function
 
-    Friend Function GetMenuItemSeventeen() As System.Windows.Forms.ToolStripMenuItem
-        Return MenuItemSeventeen
+    Friend Function GetPropertiesMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return PropertiesMenuItem
     End Function
 
-    Friend Function GetMenuItemEighteen() As System.Windows.Forms.ToolStripMenuItem
-        Return MenuItemEighteen
+    Friend Function GetSeedingLimitsMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return SeedingLimitsMenuItem
     End Function
 
-    Friend Function GetMenuItemNineteen() As System.Windows.Forms.ToolStripMenuItem
-        Return MenuItemNineteen
+    Friend Function GetSaveTorrentAsMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return SaveTorrentAsMenuItem
     End Function
 
-    Friend Function GetImportMenuItem() As System.Windows.Forms.ToolStripMenuItem
-        Return ImportMenuItem
+    Friend Function GetSpeedMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return SpeedMenuItem
     End Function
 
     Friend Function GetObjectListView() As BrightIdeasSoftware.FastObjectListView
@@ -442,83 +442,83 @@ Partial NotInheritable Class MainForm
         Return ApplyLimitsButton
     End Function
 
-    Friend Function GetRenameMenuItem() As System.Windows.Forms.ToolStripMenuItem
-        Return RenameMenuItem
+    Friend Function GetUpload10PercentMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return Upload10PercentMenuItem
     End Function
 
-    Friend Function GetHelpMenuItem() As System.Windows.Forms.ToolStripMenuItem
-        Return HelpMenuItem
+    Friend Function GetUpload20PercentMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return Upload20PercentMenuItem
     End Function
 
-    Friend Function GetAboutMenuItem() As System.Windows.Forms.ToolStripMenuItem
-        Return AboutMenuItem
+    Friend Function GetUpload40PercentMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return Upload40PercentMenuItem
     End Function
 
-    Friend Function GetSettingsMenuItem() As System.Windows.Forms.ToolStripMenuItem
-        Return SettingsMenuItem
+    Friend Function GetUpload60PercentMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return Upload60PercentMenuItem
     End Function
 
-    Friend Function GetZoomMenuItem() As System.Windows.Forms.ToolStripMenuItem
-        Return ZoomMenuItem
+    Friend Function GetUpload80PercentMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return Upload80PercentMenuItem
     End Function
 
-    Friend Function GetNextMenuItem() As System.Windows.Forms.ToolStripMenuItem
-        Return NextMenuItem
+    Friend Function GetUpload120PercentMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return Upload120PercentMenuItem
     End Function
 
-    Friend Function GetPreviousMenuItem() As System.Windows.Forms.ToolStripMenuItem
-        Return PreviousMenuItem
+    Friend Function GetUpload140PercentMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return Upload140PercentMenuItem
     End Function
 
-    Friend Function GetSelectAllMenuItem() As System.Windows.Forms.ToolStripMenuItem
-        Return SelectAllMenuItem
+    Friend Function GetUpload160PercentMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return Upload160PercentMenuItem
     End Function
 
-    Friend Function GetInvertMenuItem() As System.Windows.Forms.ToolStripMenuItem
-        Return InvertMenuItem
+    Friend Function GetUpload200PercentMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return Upload200PercentMenuItem
     End Function
 
-    Friend Function GetMoveMenuItem() As System.Windows.Forms.ToolStripMenuItem
-        Return MoveMenuItem
+    Friend Function GetUpload300PercentMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return Upload300PercentMenuItem
     End Function
 
-    Friend Function GetDownloadPresetItem1() As System.Windows.Forms.ToolStripMenuItem
-        Return DownloadPresetItem1
+    Friend Function GetDownload10PercentMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return Download10PercentMenuItem
     End Function
 
-    Friend Function GetDeleteMenuItem() As System.Windows.Forms.ToolStripMenuItem
-        Return DeleteMenuItem
+    Friend Function GetDownload20PercentMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return Download20PercentMenuItem
     End Function
 
-    Friend Function GetUndoMenuItem() As System.Windows.Forms.ToolStripMenuItem
-        Return UndoMenuItem
+    Friend Function GetDownload40PercentMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return Download40PercentMenuItem
     End Function
 
-    Friend Function GetRedoMenuItem() As System.Windows.Forms.ToolStripMenuItem
-        Return RedoMenuItem
+    Friend Function GetDownload60PercentMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return Download60PercentMenuItem
     End Function
 
-    Friend Function GetPinMenuItem() As System.Windows.Forms.ToolStripMenuItem
-        Return PinMenuItem
+    Friend Function GetDownload80PercentMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return Download80PercentMenuItem
     End Function
 
-    Friend Function GetUnpinMenuItem() As System.Windows.Forms.ToolStripMenuItem
-        Return UnpinMenuItem
+    Friend Function GetDownload120PercentMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return Download120PercentMenuItem
     End Function
 
-    Friend Function GetLockMenuItem() As System.Windows.Forms.ToolStripMenuItem
-        Return LockMenuItem
+    Friend Function GetDownload140PercentMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return Download140PercentMenuItem
     End Function
 
-    Friend Function GetSpareItem() As System.Windows.Forms.ToolStripMenuItem
-        Return SpareItem
+    Friend Function GetDownload160PercentMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return Download160PercentMenuItem
     End Function
 
-    Friend Function GetDownloadPresetItem9() As System.Windows.Forms.ToolStripMenuItem
-        Return DownloadPresetItem9
+    Friend Function GetDownload200PercentMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return Download200PercentMenuItem
     End Function
 
-    Friend Function GetDownloadPresetItem10() As System.Windows.Forms.ToolStripMenuItem
-        Return DownloadPresetItem10
+    Friend Function GetDownload300PercentMenuItem() As System.Windows.Forms.ToolStripMenuItem
+        Return Download300PercentMenuItem
     End Function
 End Class

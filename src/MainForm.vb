@@ -103,58 +103,58 @@ Partial Class MainForm
         ' Runs as the menu opens. With nothing selected, every selection-dependent item is
         ' disabled.
         If GetObjectListView().SelectedObjects.Count <= 0 Then
-            GetContextMenuItem().Enabled = False
-            GetSecondaryMenuItem().Enabled = False
-            GetMenuItemThirteen().Enabled = False
-            GetImportMenuItem().Enabled = False
-            GetMenuItemSixteen().Enabled = False
-            GetMenuItemFourteen().Enabled = False
-            GetMenuItemFifteen().Enabled = False
-            GetMenuItemSeventeen().Enabled = False
-            GetMenuItemEighteen().Enabled = False
-            GetMenuItemNineteen().Enabled = False
+            GetPauseMenuItem().Enabled = False
+            GetResumeMenuItem().Enabled = False
+            GetRemoveMenuItem().Enabled = False
+            GetSpeedMenuItem().Enabled = False
+            GetDetailsMenuItem().Enabled = False
+            GetStartMenuItem().Enabled = False
+            GetVerifyMenuItem().Enabled = False
+            GetPropertiesMenuItem().Enabled = False
+            GetSeedingLimitsMenuItem().Enabled = False
+            GetSaveTorrentAsMenuItem().Enabled = False
         Else
 
             If GetObjectListView().SelectedObjects.Count = 1 Then
-                GetMenuItemSixteen().Enabled = True
-                GetImportMenuItem().Enabled = True
-                GetContextMenuItem().Enabled = False
-                GetSecondaryMenuItem().Enabled = False
-                GetMenuItemThirteen().Enabled = False
-                GetMenuItemFourteen().Enabled = False
-                GetMenuItemNineteen().Enabled = True
+                GetDetailsMenuItem().Enabled = True
+                GetSpeedMenuItem().Enabled = True
+                GetPauseMenuItem().Enabled = False
+                GetResumeMenuItem().Enabled = False
+                GetRemoveMenuItem().Enabled = False
+                GetStartMenuItem().Enabled = False
+                GetSaveTorrentAsMenuItem().Enabled = True
                 Dim item As HashedItem = GetObjectListView().SelectedObjects(0)
-                ' For a single item, MenuItemFifteen depends on local files. A multi-selection
+                ' For a single item, VerifyMenuItem depends on local files. A multi-selection
                 ' enables it without this check.
                 If item.HasLocalFiles() = True Then
-                    GetMenuItemFifteen().Enabled = True
+                    GetVerifyMenuItem().Enabled = True
                 Else
-                    GetMenuItemFifteen().Enabled = False
+                    GetVerifyMenuItem().Enabled = False
                 End If
-                ' A paused item gets SecondaryMenuItem and MenuItemFourteen. A running one gets
-                ' ContextMenuItem, MenuItemThirteen, Seventeen and Eighteen.
+                ' A paused item gets ResumeMenuItem and StartMenuItem. A running one gets
+                ' PauseMenuItem, RemoveMenuItem, PropertiesMenuItem and SeedingLimitsMenuItem.
                 If item.IsPaused() = True Then
-                    GetSecondaryMenuItem().Enabled = True
-                    GetMenuItemFourteen().Enabled = True
+                    GetResumeMenuItem().Enabled = True
+                    GetStartMenuItem().Enabled = True
 
-                    GetMenuItemSeventeen().Enabled = False
-                    GetMenuItemEighteen().Enabled = False
+                    GetPropertiesMenuItem().Enabled = False
+                    GetSeedingLimitsMenuItem().Enabled = False
 
                 Else
-                    GetContextMenuItem().Enabled = True
-                    GetMenuItemThirteen().Enabled = True
+                    GetPauseMenuItem().Enabled = True
+                    GetRemoveMenuItem().Enabled = True
 
-                    GetMenuItemSeventeen().Enabled = True
-                    GetMenuItemEighteen().Enabled = True
+                    GetPropertiesMenuItem().Enabled = True
+                    GetSeedingLimitsMenuItem().Enabled = True
                 End If
                 ComputePresetSpeeds(item.tMaxUploadSpeed, item.tMaxDownloadSpeed)
             Else
 
-                GetMenuItemSixteen().Enabled = False
-                GetMenuItemNineteen().Enabled = False
-                GetMenuItemSeventeen().Enabled = False
+                GetDetailsMenuItem().Enabled = False
+                GetSaveTorrentAsMenuItem().Enabled = False
+                GetPropertiesMenuItem().Enabled = False
 
-                GetMenuItemEighteen().Enabled = False
+                GetSeedingLimitsMenuItem().Enabled = False
                 Dim oneIsPaused As Boolean = False
                 Dim oneIsStarted As Boolean = False
                 Dim oneIsNotAwaitingHashCheck As Boolean = False
@@ -174,33 +174,33 @@ Partial Class MainForm
                     avgTotalDown = avgTotalDown + t.tMaxDownloadSpeed
                 Next
 
-                GetImportMenuItem().Enabled = True
+                GetSpeedMenuItem().Enabled = True
 
                 ' Dividing with "/" yields a Double, which is narrowed to UInt32 with banker's
                 ' rounding. For example, limits of 100 and 201 give 301 / 2 = 150.5, which becomes
                 ' 150.
                 ComputePresetSpeeds(avgTotalUp / GetObjectListView().SelectedObjects.Count, avgTotalDown / GetObjectListView().SelectedObjects.Count)
 
-                GetMenuItemFifteen().Enabled = True
+                GetVerifyMenuItem().Enabled = True
 
                 If oneIsStarted = True Then
-                    GetContextMenuItem().Enabled = True
+                    GetPauseMenuItem().Enabled = True
                 Else
-                    GetContextMenuItem().Enabled = False
+                    GetPauseMenuItem().Enabled = False
                 End If
 
                 If oneIsNotAwaitingHashCheck = True Then
-                    GetMenuItemThirteen().Enabled = True
+                    GetRemoveMenuItem().Enabled = True
                 Else
-                    GetMenuItemThirteen().Enabled = False
+                    GetRemoveMenuItem().Enabled = False
                 End If
 
                 If oneIsPaused = True Then
-                    GetSecondaryMenuItem().Enabled = True
-                    GetMenuItemFourteen().Enabled = True
+                    GetResumeMenuItem().Enabled = True
+                    GetStartMenuItem().Enabled = True
                 Else
-                    GetSecondaryMenuItem().Enabled = False
-                    GetMenuItemFourteen().Enabled = False
+                    GetResumeMenuItem().Enabled = False
+                    GetStartMenuItem().Enabled = False
                 End If
             End If
 
@@ -236,20 +236,20 @@ Partial Class MainForm
 
         ' Items are gathered first and removed in a second pass, so the session is never changed
         ' while the selection is being walked. Paused items are collected too.
-        Dim ce As HashedItemCollection = New HashedItemCollection()
+        Dim selected As HashedItemCollection = New HashedItemCollection()
 
         For Each t As HashedItem In GetObjectListView().SelectedObjects
-            ce.AddItem(t)
+            selected.AddItem(t)
         Next
 
-        For Each t As HashedItem In ce
+        For Each t As HashedItem In selected
             ' Each item is shut down before it leaves the session.
             t.Shutdown()
             GlobalState.Session.RemoveItem(t)
         Next
 
-        ce.Clear()
-        ce = Nothing
+        selected.Clear()
+        selected = Nothing
 
         ' The list is rebound to the session because removed items would otherwise remain
         ' displayed.
@@ -343,13 +343,13 @@ Partial Class MainForm
     ''' so the CUInt calls in the x3 steps do not overflow.
     ''' </summary>
     Private Sub ComputePresetSpeeds(ByVal upload As UInt32, ByVal download As UInt32)
-        If upload > 1572864 Then
+        If upload > Limits.MaxUploadSpeed Then
             upload = 1572860
         End If
         ' A floor of 5 keeps the base above zero. The 10% preset can still round to 0, because 5 /
         ' 10 = 0.5 rounds to even.
         If upload < 5 Then upload = 5
-        If download > 2621440 Then
+        If download > Limits.MaxDownloadSpeed Then
             download = 2621435
         End If
         If download < 5 Then download = 5
@@ -381,27 +381,27 @@ Partial Class MainForm
 
         ' The menu items are filled in array order. Reordering either list makes a label disagree
         ' with the value its handler applies.
-        GetRenameMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(0), True)
-        GetHelpMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(1), True)
-        GetAboutMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(2), True)
-        GetSettingsMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(3), True)
-        GetZoomMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(4), True)
-        GetNextMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(5), True)
-        GetPreviousMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(6), True)
-        GetSelectAllMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(7), True)
-        GetInvertMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(8), True)
-        GetMoveMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(9), True)
+        GetUpload10PercentMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(0), True)
+        GetUpload20PercentMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(1), True)
+        GetUpload40PercentMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(2), True)
+        GetUpload60PercentMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(3), True)
+        GetUpload80PercentMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(4), True)
+        GetUpload120PercentMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(5), True)
+        GetUpload140PercentMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(6), True)
+        GetUpload160PercentMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(7), True)
+        GetUpload200PercentMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(8), True)
+        GetUpload300PercentMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(9), True)
 
-        GetDownloadPresetItem1().Text = SystemInfo.FormatByteSize(_speedPresets(10), True)
-        GetDeleteMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(11), True)
-        GetUndoMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(12), True)
-        GetRedoMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(13), True)
-        GetPinMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(14), True)
-        GetUnpinMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(15), True)
-        GetLockMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(16), True)
-        GetSpareItem().Text = SystemInfo.FormatByteSize(_speedPresets(17), True)
-        GetDownloadPresetItem9().Text = SystemInfo.FormatByteSize(_speedPresets(18), True)
-        GetDownloadPresetItem10().Text = SystemInfo.FormatByteSize(_speedPresets(19), True)
+        GetDownload10PercentMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(10), True)
+        GetDownload20PercentMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(11), True)
+        GetDownload40PercentMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(12), True)
+        GetDownload60PercentMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(13), True)
+        GetDownload80PercentMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(14), True)
+        GetDownload120PercentMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(15), True)
+        GetDownload140PercentMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(16), True)
+        GetDownload160PercentMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(17), True)
+        GetDownload200PercentMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(18), True)
+        GetDownload300PercentMenuItem().Text = SystemInfo.FormatByteSize(_speedPresets(19), True)
     End Sub
 
     Private Sub SetUploadTo10Percent(ByVal sender As Object, ByVal e As EventArgs)
@@ -563,11 +563,11 @@ Partial Class MainForm
             uploaded += t.tUploaded
             downloaded += t.tDownloaded
         Next
-        StatusLabelOne.Text = "Torrents: " & GlobalState.Session.Count
-        StatusLabelTwo.Text = "Running: " & running
-        StatusLabelThree.Text = "Upload: " & SystemInfo.FormatByteSize(upSpeed, True)
-        StatusLabelFour.Text = "Download: " & SystemInfo.FormatByteSize(downSpeed, True)
-        StatusLabelFive.Text = "Uploaded: " & SystemInfo.FormatByteSize(uploaded, False) & ", downloaded: " & SystemInfo.FormatByteSize(downloaded, False)
+        TorrentsStatusLabel.Text = "Torrents: " & GlobalState.Session.Count
+        RunningStatusLabel.Text = "Running: " & running
+        UploadStatusLabel.Text = "Upload: " & SystemInfo.FormatByteSize(upSpeed, True)
+        DownloadStatusLabel.Text = "Download: " & SystemInfo.FormatByteSize(downSpeed, True)
+        TransferredStatusLabel.Text = "Uploaded: " & SystemInfo.FormatByteSize(uploaded, False) & ", downloaded: " & SystemInfo.FormatByteSize(downloaded, False)
         My.Forms.StatsForm.SetRunningTime(CUInt((Date.Now - myStartTime).TotalSeconds))
     End Sub
 

@@ -47,7 +47,7 @@ Public Class MainFormTests
     End Function
 
     Private Shared Function Presets(f As MainForm) As String
-        Return String.Join(",", f.MenuItemEleven.DropDownItems.Cast(Of ToolStripItem)().Concat(f.MenuItemTwelve.DropDownItems.Cast(Of ToolStripItem)()).Select(Function(i) i.Text))
+        Return String.Join(",", f.UploadSpeedMenuItem.DropDownItems.Cast(Of ToolStripItem)().Concat(f.DownloadSpeedMenuItem.DropDownItems.Cast(Of ToolStripItem)()).Select(Function(i) i.Text))
     End Function
 
     Private Shared ReadOnly Labels As String = String.Join(",", P300.Concat(P300.Select(Function(v) v * 2UI)).Select(Function(v) SystemInfo.FormatByteSize(v, True)))
@@ -101,8 +101,8 @@ Public Class MainFormTests
             Pick(f, 0, 1)
             MenuShows(f)
             For i As Integer = 0 To 9
-                f.MenuItemEleven.DropDownItems(i).PerformClick()
-                f.MenuItemTwelve.DropDownItems(i).PerformClick()
+                f.UploadSpeedMenuItem.DropDownItems(i).PerformClick()
+                f.DownloadSpeedMenuItem.DropDownItems(i).PerformClick()
                 Assert.Equal({P300(i), P300(i) * 2UI, P300(i), P300(i) * 2UI}, {a.tMaxUploadSpeed, a.tMaxDownloadSpeed, b.tMaxUploadSpeed, b.tMaxDownloadSpeed})
             Next
         End Using
@@ -113,14 +113,14 @@ Public Class MainFormTests
         Dim a = NewItem(1, 1), b = NewItem(1, 1)
         Using f = Open(a, b)
             Pick(f, 0, 1)
-            f.ToolButtonTwo.PerformClick()
+            f.StartToolButton.PerformClick()
             Assert.False(a.IsPaused() OrElse b.IsPaused())
             Pick(f, 0)
-            f.ContextMenuItem.PerformClick()
+            f.PauseMenuItem.PerformClick()
             Assert.True(a.IsPaused() AndAlso Not b.IsPaused())
-            f.ToolButtonFour.PerformClick()
+            f.ResumeToolButton.PerformClick()
             Assert.False(a.IsPaused())
-            f.MenuItemFifteen.PerformClick()
+            f.VerifyMenuItem.PerformClick()
             Assert.Equal({0UL, 100UL}, {a.tTotalBytesLeft, b.tTotalBytesLeft})
         End Using
     End Sub
@@ -132,11 +132,11 @@ Public Class MainFormTests
         Using f = Open(a, b, c)
             SettingsStore.SetValue(L(421083121), "True")
             Pick(f, 0, 1)
-            Answering(Sub() f.MenuItemThirteen.PerformClick(), Press("No"))
+            Answering(Sub() f.RemoveMenuItem.PerformClick(), Press("No"))
             Assert.Equal(3, f.ObjectListView.Items.Count)
-            Answering(Sub() f.ToolButtonFive.PerformClick(), Press("Yes"))
+            Answering(Sub() f.RemoveToolButton.PerformClick(), Press("Yes"))
             Assert.Same(c, f.ObjectListView.Items.Cast(Of ListViewItem)().Single().Tag)
-            Assert.Equal("Torrents: 1", f.StatusLabelOne.Text)
+            Assert.Equal("Torrents: 1", f.TorrentsStatusLabel.Text)
         End Using
     End Sub
 
@@ -189,12 +189,12 @@ Public Class MainFormTests
         Using f = Open(a)
             Pick(f, 0)
             MenuShows(f)
-            Answering(Sub() f.MenuItemSeventeen.PerformClick(), Press("Yes"), Sub(d) d.DialogResult = DialogResult.OK)
+            Answering(Sub() f.PropertiesMenuItem.PerformClick(), Press("Yes"), Sub(d) d.DialogResult = DialogResult.OK)
             Dim p As SortedList = MyProviders.GetForms().TorrentPropertiesForm().GetProperties()
             Assert.Equal({CStr(p(HashedItem.PropertyUploadSpeed)), CStr(p(HashedItem.PropertyTags))}, {CStr(a.tMaxUploadSpeed), a.tTags})
             a.tTotalBytesLeft = 0
             Dim boxEnabled As Boolean = True
-            Answering(Sub() f.MenuItemEighteen.PerformClick(), Press("Yes"), Sub(d)
+            Answering(Sub() f.SeedingLimitsMenuItem.PerformClick(), Press("Yes"), Sub(d)
                 boxEnabled = DirectCast(d, SeedingLimitsForm).GetFirstLimitBox().Enabled
                 d.DialogResult = DialogResult.OK
             End Sub)
@@ -209,12 +209,12 @@ Public Class MainFormTests
         Using f = Open(a)
             Pick(f, 0)
             MenuShows(f)
-            f.MenuItemEleven.DropDownItems(9).PerformClick()
+            f.UploadSpeedMenuItem.DropDownItems(9).PerformClick()
             Assert.Equal({"900", SystemInfo.FormatByteSize(900, True), "600"}, {f.UploadLimitBox.Text, f.UploadLimitLabel.Text, f.DownloadLimitBox.Text})
             f.DownloadLimitBox.Text = "7"
             f.ApplyLimitsButton.PerformClick()
             Assert.Equal({900UI, 7UI}, {a.tMaxUploadSpeed, a.tMaxDownloadSpeed})
-            Answering(Sub() f.MenuItemSeventeen.PerformClick(), Press("Yes"), Sub(d)
+            Answering(Sub() f.PropertiesMenuItem.PerformClick(), Press("Yes"), Sub(d)
                 DirectCast(d, TorrentPropertiesForm).textBoxUploadSpeed.Text = "1234"
                 d.DialogResult = DialogResult.OK
             End Sub)
@@ -232,9 +232,9 @@ Public Class MainFormTests
             Pick(f, 0)
             MenuShows(f)
             a.tName = "renamed"
-            Answering(Sub() f.MenuItemSixteen.PerformClick(), Sub(d) d.DialogResult = DialogResult.Cancel)
+            Answering(Sub() f.DetailsMenuItem.PerformClick(), Sub(d) d.DialogResult = DialogResult.Cancel)
             Assert.NotEqual("renamed", f.ObjectListView.Items(0).Text)
-            Answering(Sub() f.MenuItemSixteen.PerformClick(), Sub(d) d.DialogResult = DialogResult.OK)
+            Answering(Sub() f.DetailsMenuItem.PerformClick(), Sub(d) d.DialogResult = DialogResult.OK)
             Assert.Equal("renamed", f.ObjectListView.Items(0).Text)
         End Using
     End Sub
@@ -246,7 +246,7 @@ Public Class MainFormTests
         Using f = Open(a)
             Pick(f, 0)
             MenuShows(f)
-            Answering(Sub() f.MenuItemNineteen.PerformClick(), Sub(d)
+            Answering(Sub() f.SaveTorrentAsMenuItem.PerformClick(), Sub(d)
                 d.Controls.OfType(Of ComboBox)().First(Function(c) c.Text.EndsWith(".torrent")).Text = target
                 Press("Save")(d)
             End Sub)
@@ -270,7 +270,7 @@ Public Class MainFormTests
             Assert.Equal("Torrents: 2 Running: 0 Upload: 2.00 KB/s Download: 1.00 KB/s Uploaded: 4.88 KB, downloaded: 0 B", String.Join(" ", f.StatusBar.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text)))
             Dim stats As StatsForm = MyProviders.GetForms().StatsForm
             Dim shown As String() = Nothing
-            Answering(Sub() f.MenuItemNine.PerformClick(), Sub(d)
+            Answering(Sub() f.StatisticsMenuItem.PerformClick(), Sub(d)
                 shown = {stats.LabelRunningTime.Text, stats.LabelLaunches.Text}
                 d.Close()
             End Sub)
@@ -283,7 +283,7 @@ Public Class MainFormTests
     Public Sub MenusOpenTheDialogsAndTheWizard()
         Dim added = NewItem(1, 1)
         Using f = Open(NewItem(1, 1))
-            For Each m In {(f.MenuItemFive, GetType(SettingsForm)), (f.MenuItemSix, GetType(LanguagePickerForm)), (f.MenuItemSeven, GetType(DifficultyDialog)), (f.MenuItemTen, GetType(AboutForm))}
+            For Each m In {(f.SettingsMenuItem, GetType(SettingsForm)), (f.LanguageMenuItem, GetType(LanguagePickerForm)), (f.DifficultyMenuItem, GetType(DifficultyDialog)), (f.AboutMenuItem, GetType(AboutForm))}
                 Dim seen As Type = Nothing
                 Answering(Sub() m.Item1.PerformClick(), Sub(d)
                     seen = d.GetType()
@@ -291,7 +291,7 @@ Public Class MainFormTests
                 End Sub)
                 Assert.Equal(m.Item2, seen)
             Next
-            Answering(Sub() f.ToolButtonOne.PerformClick(), Sub(d)
+            Answering(Sub() f.AddToolButton.PerformClick(), Sub(d)
                 GlobalState.Session.AddItem(added)
                 d.Close()
             End Sub)
@@ -323,7 +323,7 @@ Public Class MainFormTests
         Dim a = NewItem(1, 1)
         Dim f = Open(a)
         SettingsStore.SetValue("Launches", "42")
-        f.MenuItemThree.PerformClick()
+        f.ExitMenuItem.PerformClick()
         Assert.True(f.IsDisposed)
         SettingsStore.Load()
         Assert.Equal("42", SettingsStore.GetValue("Launches"))
