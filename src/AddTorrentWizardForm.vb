@@ -115,11 +115,11 @@ Partial Friend NotInheritable Class AddTorrentWizardForm
     End Sub
 
     Private Sub OnUploadSpeedLeave(ByVal sender As Object, ByVal e As EventArgs) Handles UploadSpeedTextBox.Leave
-        Limits.LimitSpeed(UploadSpeedTextBox, UploadSpeedEqualsLabel, Limits.FirstSizeLimit)
+        Limits.LimitSpeed(UploadSpeedTextBox, UploadSpeedEqualsLabel, Limits.MaxUploadSpeed)
     End Sub
 
     Private Sub OnDownloadSpeedLeave(ByVal sender As Object, ByVal e As EventArgs) Handles DownloadSpeedTextBox.Leave
-        Limits.LimitSpeed(DownloadSpeedTextBox, DownloadSpeedEqualsLabel, Limits.SecondSizeLimit)
+        Limits.LimitSpeed(DownloadSpeedTextBox, DownloadSpeedEqualsLabel, Limits.MaxDownloadSpeed)
     End Sub
 
     Private Sub OnProxyAuthenticationChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ProxyAuthenticationCheckBox.CheckedChanged
@@ -146,8 +146,8 @@ Partial Friend NotInheritable Class AddTorrentWizardForm
 
     ''' <summary>Adds a paused item for every loaded torrent the session does not hold yet.</summary>
     Private Sub OnFinishClick(ByVal sender As Object, ByVal e As EventArgs) Handles FinishLink.Click
-        Dim upload As UInt32 = Limits.LimitSpeed(UploadSpeedTextBox, UploadSpeedEqualsLabel, Limits.FirstSizeLimit)
-        Dim download As UInt32 = Limits.LimitSpeed(DownloadSpeedTextBox, DownloadSpeedEqualsLabel, Limits.SecondSizeLimit)
+        Dim upload As UInt32 = Limits.LimitSpeed(UploadSpeedTextBox, UploadSpeedEqualsLabel, Limits.MaxUploadSpeed)
+        Dim download As UInt32 = Limits.LimitSpeed(DownloadSpeedTextBox, DownloadSpeedEqualsLabel, Limits.MaxDownloadSpeed)
         Dim proxy As Integer = Array.FindIndex(ProxyRadios(), Function(radio) radio.Checked)
         For Each row As TorrentRow In myRows
             If row.Reader Is Nothing Then Continue For

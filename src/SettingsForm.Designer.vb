@@ -440,31 +440,31 @@ Partial Class SettingsForm
         '
         'Events
         '
-        AddHandler Me.radioButtonRandomPort.CheckedChanged, AddressOf OnLimitCheckedChanged
-        AddHandler Me.radioButtonFixedPort.CheckedChanged, AddressOf OnNoLimitCheckedChanged
-        AddHandler Me.radioButtonNoProxy.CheckedChanged, AddressOf OnRadioNoneChanged
-        AddHandler Me.radioButtonSocks4.CheckedChanged, AddressOf OnRadioOptionOneChanged
-        AddHandler Me.radioButtonSocks4a.CheckedChanged, AddressOf OnRadioOptionTwoChanged
-        AddHandler Me.radioButtonSocks5.CheckedChanged, AddressOf OnRadioOptionThreeChanged
-        AddHandler Me.radioButtonHttp.CheckedChanged, AddressOf OnRadioOptionFourChanged
-        AddHandler Me.radioButtonLeecher.CheckedChanged, AddressOf OnFirstRadioDisableInput
-        AddHandler Me.radioButtonSeeder.CheckedChanged, AddressOf OnSecondRadioDisableInput
-        AddHandler Me.radioButtonCustom.CheckedChanged, AddressOf OnThirdRadioEnableInput
-        AddHandler Me.checkBoxProxyAuthentication.CheckedChanged, AddressOf OnSecondaryToggleChanged
-        AddHandler Me.checkBoxMinimizeTray.CheckedChanged, AddressOf OnToggleEnablesSubOption
+        AddHandler Me.radioButtonRandomPort.CheckedChanged, AddressOf OnRandomPortCheckedChanged
+        AddHandler Me.radioButtonFixedPort.CheckedChanged, AddressOf OnFixedPortCheckedChanged
+        AddHandler Me.radioButtonNoProxy.CheckedChanged, AddressOf OnNoProxyRadioChanged
+        AddHandler Me.radioButtonSocks4.CheckedChanged, AddressOf OnSocks4RadioChanged
+        AddHandler Me.radioButtonSocks4a.CheckedChanged, AddressOf OnSocks4aRadioChanged
+        AddHandler Me.radioButtonSocks5.CheckedChanged, AddressOf OnSocks5RadioChanged
+        AddHandler Me.radioButtonHttp.CheckedChanged, AddressOf OnHttpRadioChanged
+        AddHandler Me.radioButtonLeecher.CheckedChanged, AddressOf OnLeecherRadioDisableInput
+        AddHandler Me.radioButtonSeeder.CheckedChanged, AddressOf OnSeederRadioDisableInput
+        AddHandler Me.radioButtonCustom.CheckedChanged, AddressOf OnCustomRadioEnableInput
+        AddHandler Me.checkBoxProxyAuthentication.CheckedChanged, AddressOf OnProxyAuthenticationChanged
+        AddHandler Me.checkBoxMinimizeTray.CheckedChanged, AddressOf OnMinimizeTrayEnablesNotification
         AddHandler Me.textBoxHostPort.KeyPress, AddressOf OnDigitsOnlyKeyPress
-        AddHandler Me.textBoxHostPort.Leave, AddressOf OnMaxValueLeave
-        AddHandler Me.textBoxUploadSpeed.KeyDown, AddressOf OnKeyDownSelectAllFirst
-        AddHandler Me.textBoxUploadSpeed.KeyPress, AddressOf OnDigitsOnlyKeyPressSecond
-        AddHandler Me.textBoxUploadSpeed.Leave, AddressOf OnSizeLeaveLimit
-        AddHandler Me.textBoxDownloadSpeed.KeyDown, AddressOf OnKeyDownSelectAllSecond
-        AddHandler Me.textBoxDownloadSpeed.KeyPress, AddressOf OnDigitsOnlyKeyPressSecond
-        AddHandler Me.textBoxDownloadSpeed.Leave, AddressOf OnSecondSizeLeaveLimit
+        AddHandler Me.textBoxHostPort.Leave, AddressOf OnHostPortLeave
+        AddHandler Me.textBoxUploadSpeed.KeyDown, AddressOf OnUploadSpeedKeyDownSelectAll
+        AddHandler Me.textBoxUploadSpeed.KeyPress, AddressOf OnSpeedDigitsOnlyKeyPress
+        AddHandler Me.textBoxUploadSpeed.Leave, AddressOf OnUploadSpeedLeave
+        AddHandler Me.textBoxDownloadSpeed.KeyDown, AddressOf OnDownloadSpeedKeyDownSelectAll
+        AddHandler Me.textBoxDownloadSpeed.KeyPress, AddressOf OnSpeedDigitsOnlyKeyPress
+        AddHandler Me.textBoxDownloadSpeed.Leave, AddressOf OnDownloadSpeedLeave
         AddHandler Me.textBoxDone.KeyPress, AddressOf OnDecimalKeyPress
         AddHandler Me.textBoxDone.Leave, AddressOf OnPercentLeave
         AddHandler Me.linkLabelCheckPort.LinkClicked, AddressOf OnLinkClickedOpenUrl
         AddHandler Me.myTabControlOptions.SelectedIndexChanged, AddressOf OnSelectedTabLoadReadme
-        AddHandler Me.myCommandLinkReload.Click, AddressOf OnFormLoadReadFile
+        AddHandler Me.myCommandLinkReload.Click, AddressOf OnReloadReadFile
         AddHandler Me.myCommandLinkClean.Click, AddressOf OnCleanClick
         AddHandler Me.mclApply.Click, AddressOf OnApplyClick
         AddHandler Me.mclClose.Click, AddressOf OnCloseClick
@@ -565,35 +565,35 @@ Partial Class SettingsForm
     Friend WithEvents checkBoxShowStatusBar As System.Windows.Forms.CheckBox
     Friend WithEvents checkBoxShowToolbarPanel As System.Windows.Forms.CheckBox
 
-    Friend Function GetShowIconsCheck() As System.Windows.Forms.CheckBox
+    Friend Function GetShowFavIconsCheck() As System.Windows.Forms.CheckBox
         Return checkBoxShowFavIcons
     End Function
 
-    Friend Function GetLogCheck() As System.Windows.Forms.CheckBox
+    Friend Function GetShowCopyMenuItemCheck() As System.Windows.Forms.CheckBox
         Return checkBoxShowCopyMenuItem
     End Function
 
-    Friend Function GetUseProxyCheck() As System.Windows.Forms.CheckBox
+    Friend Function GetShowUpdateMenuItemCheck() As System.Windows.Forms.CheckBox
         Return checkBoxShowUpdateMenuItem
     End Function
 
-    Friend Function GetDebugCheck() As System.Windows.Forms.CheckBox
+    Friend Function GetShowScrapeMenuItemCheck() As System.Windows.Forms.CheckBox
         Return checkBoxShowScrapeMenuItem
     End Function
 
-    Friend Function GetVerboseCheck() As System.Windows.Forms.CheckBox
+    Friend Function GetShowLogTabCheck() As System.Windows.Forms.CheckBox
         Return checkBoxShowLogTab
     End Function
 
-    Friend Function GetSslCheck() As System.Windows.Forms.CheckBox
+    Friend Function GetShowToolbarPanelCheck() As System.Windows.Forms.CheckBox
         Return checkBoxShowToolbarPanel
     End Function
 
-    Friend Function GetReadOnlyCheck() As System.Windows.Forms.CheckBox
+    Friend Function GetShowStatusBarCheck() As System.Windows.Forms.CheckBox
         Return checkBoxShowStatusBar
     End Function
 
-    Friend Function GetHiddenCheck() As System.Windows.Forms.CheckBox
+    Friend Function GetAlwaysShowTrayCheck() As System.Windows.Forms.CheckBox
         Return checkBoxAlwaysShowTray
     End Function
 
@@ -601,27 +601,27 @@ Partial Class SettingsForm
         Return checkBoxEnableLogging
     End Function
 
-    Friend Function GetExtraOptionCheck() As System.Windows.Forms.CheckBox
+    Friend Function GetAllowAnyLoggingCheck() As System.Windows.Forms.CheckBox
         Return checkBoxAllowAnyLogging
     End Function
 
-    Friend Function GetCacheCheck() As System.Windows.Forms.CheckBox
+    Friend Function GetImproveMemoryConsumptionCheck() As System.Windows.Forms.CheckBox
         Return checkBoxImproveMemoryConsumption
     End Function
 
-    Friend Function GetCompactViewCheck() As System.Windows.Forms.CheckBox
+    Friend Function GetMinimizeTrayCheck() As System.Windows.Forms.CheckBox
         Return checkBoxMinimizeTray
     End Function
 
-    Friend Function GetAutoSaveCheck() As System.Windows.Forms.CheckBox
+    Friend Function GetMinimizedTrayNotificationCheck() As System.Windows.Forms.CheckBox
         Return checkBoxMinimizedTrayNotification
     End Function
 
-    Friend Function GetMaxEntriesInput() As System.Windows.Forms.NumericUpDown
+    Friend Function GetSecondsUpdateInterfaceInput() As System.Windows.Forms.NumericUpDown
         Return numericUpDownSecondsUpdateInterface
     End Function
 
-    Friend Function GetShortcutsTab() As System.Windows.Forms.TabPage
+    Friend Function GetBugsTab() As System.Windows.Forms.TabPage
         Return tabPageBugs
     End Function
 
@@ -629,99 +629,99 @@ Partial Class SettingsForm
         Return textBoxLogData
     End Function
 
-    Friend Function GetModeRadioOne() As System.Windows.Forms.RadioButton
+    Friend Function GetRandomPortRadio() As System.Windows.Forms.RadioButton
         Return radioButtonRandomPort
     End Function
 
-    Friend Function GetModeRadioTwo() As System.Windows.Forms.RadioButton
+    Friend Function GetFixedPortRadio() As System.Windows.Forms.RadioButton
         Return radioButtonFixedPort
     End Function
 
-    Friend Function GetPortInput() As System.Windows.Forms.NumericUpDown
+    Friend Function GetPortAInput() As System.Windows.Forms.NumericUpDown
         Return numericUpDownPortA
     End Function
 
-    Friend Function GetTimeoutInput() As System.Windows.Forms.NumericUpDown
+    Friend Function GetPortBInput() As System.Windows.Forms.NumericUpDown
         Return numericUpDownPortB
     End Function
 
-    Friend Function GetRetryCountInput() As System.Windows.Forms.NumericUpDown
+    Friend Function GetFixedPortInput() As System.Windows.Forms.NumericUpDown
         Return numericUpDownFixedPort
     End Function
 
-    Friend Function GetThemeRadioDark() As System.Windows.Forms.RadioButton
+    Friend Function GetNoProxyRadio() As System.Windows.Forms.RadioButton
         Return radioButtonNoProxy
     End Function
 
-    Friend Function GetThemeRadioLight() As System.Windows.Forms.RadioButton
+    Friend Function GetSocks4Radio() As System.Windows.Forms.RadioButton
         Return radioButtonSocks4
     End Function
 
-    Friend Function GetThemeRadioSystem() As System.Windows.Forms.RadioButton
+    Friend Function GetSocks4aRadio() As System.Windows.Forms.RadioButton
         Return radioButtonSocks4a
     End Function
 
-    Friend Function GetFontRadioSmall() As System.Windows.Forms.RadioButton
+    Friend Function GetSocks5Radio() As System.Windows.Forms.RadioButton
         Return radioButtonSocks5
     End Function
 
-    Friend Function GetFontRadioLarge() As System.Windows.Forms.RadioButton
+    Friend Function GetHttpRadio() As System.Windows.Forms.RadioButton
         Return radioButtonHttp
     End Function
 
-    Friend Function GetUserInput() As System.Windows.Forms.TextBox
+    Friend Function GetHostNameInput() As System.Windows.Forms.TextBox
         Return textBoxHostName
     End Function
 
-    Friend Function GetSearchBox() As System.Windows.Forms.TextBox
+    Friend Function GetHostPortInput() As System.Windows.Forms.TextBox
         Return textBoxHostPort
     End Function
 
-    Friend Function GetSecondaryToggleCheck() As System.Windows.Forms.CheckBox
+    Friend Function GetProxyAuthenticationCheck() As System.Windows.Forms.CheckBox
         Return checkBoxProxyAuthentication
     End Function
 
-    Friend Function GetSecondaryTextInput() As System.Windows.Forms.TextBox
+    Friend Function GetProxyUsernameInput() As System.Windows.Forms.TextBox
         Return textBoxProxyUsername
     End Function
 
-    Friend Function GetNameInput() As System.Windows.Forms.TextBox
+    Friend Function GetProxyPasswordInput() As System.Windows.Forms.TextBox
         Return textBoxProxyPassword
     End Function
 
-    Friend Function GetKeyInput() As System.Windows.Forms.TextBox
+    Friend Function GetUploadSpeedInput() As System.Windows.Forms.TextBox
         Return textBoxUploadSpeed
     End Function
 
-    Friend Function GetNoteLabel() As System.Windows.Forms.Label
+    Friend Function GetUploadSpeedEqualsLabel() As System.Windows.Forms.Label
         Return labelUploadSpeedEquals
     End Function
 
-    Friend Function GetSecondSizeInput() As System.Windows.Forms.TextBox
+    Friend Function GetDownloadSpeedInput() As System.Windows.Forms.TextBox
         Return textBoxDownloadSpeed
     End Function
 
-    Friend Function GetWarningLabel() As System.Windows.Forms.Label
+    Friend Function GetDownloadSpeedEqualsLabel() As System.Windows.Forms.Label
         Return labelDownloadSpeedEquals
     End Function
 
-    Friend Function GetRememberCheck() As System.Windows.Forms.CheckBox
+    Friend Function GetGradualIncreaseCheck() As System.Windows.Forms.CheckBox
         Return checkBoxGradualIncrease
     End Function
 
-    Friend Function GetSortRadioName() As System.Windows.Forms.RadioButton
+    Friend Function GetLeecherRadio() As System.Windows.Forms.RadioButton
         Return radioButtonLeecher
     End Function
 
-    Friend Function GetSortRadioDate() As System.Windows.Forms.RadioButton
+    Friend Function GetSeederRadio() As System.Windows.Forms.RadioButton
         Return radioButtonSeeder
     End Function
 
-    Friend Function GetSortRadioCustom() As System.Windows.Forms.RadioButton
+    Friend Function GetCustomRadio() As System.Windows.Forms.RadioButton
         Return radioButtonCustom
     End Function
 
-    Friend Function GetFilterBox() As System.Windows.Forms.TextBox
+    Friend Function GetDoneInput() As System.Windows.Forms.TextBox
         Return textBoxDone
     End Function
 

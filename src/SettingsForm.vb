@@ -25,101 +25,101 @@ Partial Friend Class SettingsForm
     ''' selecting all, and the next KeyPress in any of the digit or text handlers clears it and
     ''' swallows that character.
     ''' </summary>
-    Private _loaded As Boolean
+    Private _selectAllPressed As Boolean
 #End Region
 
 #Region "Events"
 
     Private Sub OnFormLoadLoadSettings(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' CHECKBOXES
-        GetShowIconsCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082814)))
-        GetLogCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082773)))
-        GetUseProxyCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082732)))
-        GetVerboseCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082689)))
+        GetShowFavIconsCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082814)))
+        GetShowCopyMenuItemCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082773)))
+        GetShowUpdateMenuItemCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082732)))
+        GetShowLogTabCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082689)))
         CheckBoxShowWafflesMethod.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082714)))
         CheckBoxShowFlashMethod.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082628)))
-        GetDebugCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083108)))
+        GetShowScrapeMenuItemCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083108)))
         CheckBoxShowConfirmationDelete.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083121)))
         CheckBoxShowConfirmationExiting.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083094)))
         CheckBoxShowLeftPanel.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082856)))
         CheckBoxShowDetailsPanel.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082874)))
-        GetReadOnlyCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082833)))
-        GetHiddenCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082796)))
+        GetShowStatusBarCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082833)))
+        GetAlwaysShowTrayCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082796)))
         ' Both radios are set from the same stored Boolean, and in opposite senses, so exactly one
         ' of them ends up checked whatever the old state of the pair was.
-        GetModeRadioTwo.Checked = Not CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083019)))
-        GetModeRadioOne.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083019)))
+        GetFixedPortRadio.Checked = Not CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083019)))
+        GetRandomPortRadio.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083019)))
         ' Setting Value throws ArgumentOutOfRangeException when the stored number lies outside the
         ' control's Minimum and Maximum. The same rule applies to the two inputs below and to
-        ' GetMaxEntriesInput.
-        GetRetryCountInput.Value = CDec(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083061)))
-        GetPortInput.Value = CDec(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082977)))
-        GetTimeoutInput.Value = CDec(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082999)))
+        ' GetSecondsUpdateInterfaceInput.
+        GetFixedPortInput.Value = CDec(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083061)))
+        GetPortAInput.Value = CDec(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082977)))
+        GetPortBInput.Value = CDec(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082999)))
         CheckBoxPortMapping.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082953)))
         TextBoxIpHostname.Text = SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082116))
 
         ' RADIOBUTTONS
         Select Case SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082918))
             ' Stored values 0 to 4 each select one of five radios. Any other value, including one
-            ' that is not an integer, falls back to the dark theme radio.
+            ' that is not an integer, falls back to the no-proxy radio.
             Case 0
-                GetThemeRadioDark.Checked = True
+                GetNoProxyRadio.Checked = True
 
             Case 1
-                GetThemeRadioLight.Checked = True
+                GetSocks4Radio.Checked = True
 
             Case 2
-                GetThemeRadioSystem.Checked = True
+                GetSocks4aRadio.Checked = True
 
             Case 3
-                GetFontRadioSmall.Checked = True
+                GetSocks5Radio.Checked = True
 
             Case 4
-                GetFontRadioLarge.Checked = True
+                GetHttpRadio.Checked = True
 
             Case Else
-                GetThemeRadioDark.Checked = True
+                GetNoProxyRadio.Checked = True
 
         End Select
 
-        GetUserInput.Text = SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082881))
-        GetSearchBox.Text = SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082904))
-        GetSecondaryToggleCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083332)))
-        GetSecondaryTextInput.Text = SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083352))
-        GetNameInput.Text = SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083327))
-        GetRememberCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083282)))
-        GetKeyInput.Text = SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083249))
-        GetSecondSizeInput.Text = SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083230))
+        GetHostNameInput.Text = SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082881))
+        GetHostPortInput.Text = SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421082904))
+        GetProxyAuthenticationCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083332)))
+        GetProxyUsernameInput.Text = SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083352))
+        GetProxyPasswordInput.Text = SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083327))
+        GetGradualIncreaseCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083282)))
+        GetUploadSpeedInput.Text = SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083249))
+        GetDownloadSpeedInput.Text = SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083230))
 
         Try
             ' CUInt throws on text that is not a number, on negatives and above UInt32.MaxValue,
-            ' and the Catch then falls back to the first radio. A fractional value is rounded
-            ' first, so "100.4" becomes 100 and selects the second radio, while "75.5" becomes 76
+            ' and the Catch then falls back to the leecher radio. A fractional value is rounded
+            ' first, so "100.4" becomes 100 and selects the seeder radio, while "75.5" becomes 76
             ' and selects the custom radio.
             Dim speedLimit As UInt32 = CUInt(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083137)))
 
             If speedLimit = 0 Then
-                GetSortRadioName.Checked = True
+                GetLeecherRadio.Checked = True
             ElseIf speedLimit = 100 Then
-                GetSortRadioDate.Checked = True
+                GetSeederRadio.Checked = True
             Else
-                GetSortRadioCustom.Checked = True
+                GetCustomRadio.Checked = True
                 ' The raw stored text is copied here rather than the rounded number, so "75.5"
                 ' shows as "75.5". OnPercentLeave validates it again when the box loses focus.
-                GetFilterBox.Text = SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083137))
+                GetDoneInput.Text = SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083137))
             End If
         Catch ex As Exception
-            GetSortRadioName.Checked = True
+            GetLeecherRadio.Checked = True
         End Try
 
         GetEnableLoggingCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083622)))
-        GetMaxEntriesInput.Value = CDec(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083644)))
-        GetCompactViewCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083559)))
-        GetAutoSaveCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083568)))
-        GetExtraOptionCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083494)))
-        GetSslCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083531)))
+        GetSecondsUpdateInterfaceInput.Value = CDec(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083644)))
+        GetMinimizeTrayCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083559)))
+        GetMinimizedTrayNotificationCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083568)))
+        GetAllowAnyLoggingCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083494)))
+        GetShowToolbarPanelCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083531)))
         CheckBoxCloseToTray.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083519)))
-        GetCacheCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083467)))
+        GetImproveMemoryConsumptionCheck.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083467)))
         CheckBoxShowHelp.Checked = CBool(SettingsStore2.SettingsStore.GetValue(StringTable.Lookup(421083445)))
 
         ' IMAGES
@@ -140,11 +140,11 @@ Partial Friend Class SettingsForm
 
 
     ''' <summary>
-    ''' The readme is read again from the program's startup folder each time the shortcuts tab
+    ''' The readme is read again from the program's startup folder each time the bugs tab
     ''' becomes selected. Any read failure leaves the text box unchanged.
     ''' </summary>
     Private Sub OnSelectedTabLoadReadme(ByVal sender As Object, ByVal e As System.EventArgs)
-        If GetPageSelector.SelectedTab Is GetShortcutsTab Then
+        If GetPageSelector.SelectedTab Is GetBugsTab Then
             Try
                 ' Open application readme file
                 Using reader As New FileStream(IO.Path.Combine(Application.StartupPath, StringTable.Lookup(421077206)), FileMode.Open, FileAccess.Read)
@@ -174,27 +174,27 @@ Partial Friend Class SettingsForm
 
 
     ''' <summary>
-    ''' The retry count is editable only while the second mode radio is checked.
+    ''' The fixed port is editable only while the fixed port radio is checked.
     ''' </summary>
-    Private Sub OnNoLimitCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
-        If GetModeRadioTwo.Checked Then
-            GetRetryCountInput.Enabled = True
+    Private Sub OnFixedPortCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If GetFixedPortRadio.Checked Then
+            GetFixedPortInput.Enabled = True
         Else
-            GetRetryCountInput.Enabled = False
+            GetFixedPortInput.Enabled = False
         End If
     End Sub
 
 
     ''' <summary>
-    ''' The port and timeout inputs are editable only while the first mode radio is checked.
+    ''' The two port inputs are editable only while the random port radio is checked.
     ''' </summary>
-    Private Sub OnLimitCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
-        If GetModeRadioOne.Checked Then
-            GetPortInput.Enabled = True
-            GetTimeoutInput.Enabled = True
+    Private Sub OnRandomPortCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If GetRandomPortRadio.Checked Then
+            GetPortAInput.Enabled = True
+            GetPortBInput.Enabled = True
         Else
-            GetPortInput.Enabled = False
-            GetTimeoutInput.Enabled = False
+            GetPortAInput.Enabled = False
+            GetPortBInput.Enabled = False
         End If
     End Sub
 
@@ -204,111 +204,111 @@ Partial Friend Class SettingsForm
     ''' radio being unchecked, so that radio's handler does nothing, and only the newly checked
     ''' radio decides which inputs are enabled.
     ''' </summary>
-    Private Sub OnRadioNoneChanged(ByVal sender As Object, ByVal e As EventArgs)
-        If GetThemeRadioDark.Checked Then
-            GetUserInput.Enabled = False
-            GetSearchBox.Enabled = False
-            GetSecondaryToggleCheck.Enabled = False
-            GetSecondaryTextInput.Enabled = False
-            GetNameInput.Enabled = False
+    Private Sub OnNoProxyRadioChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If GetNoProxyRadio.Checked Then
+            GetHostNameInput.Enabled = False
+            GetHostPortInput.Enabled = False
+            GetProxyAuthenticationCheck.Enabled = False
+            GetProxyUsernameInput.Enabled = False
+            GetProxyPasswordInput.Enabled = False
         End If
     End Sub
 
 
     ''' <summary>
-    ''' With this radio and the system radio, GetNameInput stays disabled even when the secondary
-    ''' toggle is on. The two font radios enable it. OnSecondaryToggleChanged repeats this table and
-    ''' must be kept in step with it.
+    ''' With this radio and the SOCKS4a radio, GetProxyPasswordInput stays disabled even when proxy
+    ''' authentication is on. The SOCKS5 and HTTP radios enable it. OnProxyAuthenticationChanged
+    ''' repeats this table and must be kept in step with it.
     ''' </summary>
-    Private Sub OnRadioOptionOneChanged(ByVal sender As Object, ByVal e As EventArgs)
-        If GetThemeRadioLight.Checked Then
-            GetUserInput.Enabled = True
-            GetSearchBox.Enabled = True
-            GetSecondaryToggleCheck.Enabled = True
-            If GetSecondaryToggleCheck.Checked Then
-                GetSecondaryTextInput.Enabled = True
-                GetNameInput.Enabled = False
+    Private Sub OnSocks4RadioChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If GetSocks4Radio.Checked Then
+            GetHostNameInput.Enabled = True
+            GetHostPortInput.Enabled = True
+            GetProxyAuthenticationCheck.Enabled = True
+            If GetProxyAuthenticationCheck.Checked Then
+                GetProxyUsernameInput.Enabled = True
+                GetProxyPasswordInput.Enabled = False
             Else
-                GetSecondaryTextInput.Enabled = False
-                GetNameInput.Enabled = False
+                GetProxyUsernameInput.Enabled = False
+                GetProxyPasswordInput.Enabled = False
             End If
         End If
     End Sub
 
 
-    Private Sub OnRadioOptionTwoChanged(ByVal sender As Object, ByVal e As EventArgs)
-        If GetThemeRadioSystem.Checked Then
-            GetUserInput.Enabled = True
-            GetSearchBox.Enabled = True
-            GetSecondaryToggleCheck.Enabled = True
-            If GetSecondaryToggleCheck.Checked Then
-                GetSecondaryTextInput.Enabled = True
-                GetNameInput.Enabled = False
+    Private Sub OnSocks4aRadioChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If GetSocks4aRadio.Checked Then
+            GetHostNameInput.Enabled = True
+            GetHostPortInput.Enabled = True
+            GetProxyAuthenticationCheck.Enabled = True
+            If GetProxyAuthenticationCheck.Checked Then
+                GetProxyUsernameInput.Enabled = True
+                GetProxyPasswordInput.Enabled = False
             Else
-                GetSecondaryTextInput.Enabled = False
-                GetNameInput.Enabled = False
+                GetProxyUsernameInput.Enabled = False
+                GetProxyPasswordInput.Enabled = False
             End If
         End If
     End Sub
 
 
-    Private Sub OnRadioOptionThreeChanged(ByVal sender As Object, ByVal e As EventArgs)
-        If GetFontRadioSmall.Checked Then
-            GetUserInput.Enabled = True
-            GetSearchBox.Enabled = True
-            GetSecondaryToggleCheck.Enabled = True
-            If GetSecondaryToggleCheck.Checked Then
-                GetSecondaryTextInput.Enabled = True
-                GetNameInput.Enabled = True
+    Private Sub OnSocks5RadioChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If GetSocks5Radio.Checked Then
+            GetHostNameInput.Enabled = True
+            GetHostPortInput.Enabled = True
+            GetProxyAuthenticationCheck.Enabled = True
+            If GetProxyAuthenticationCheck.Checked Then
+                GetProxyUsernameInput.Enabled = True
+                GetProxyPasswordInput.Enabled = True
             Else
-                GetSecondaryTextInput.Enabled = False
-                GetNameInput.Enabled = False
+                GetProxyUsernameInput.Enabled = False
+                GetProxyPasswordInput.Enabled = False
             End If
         End If
     End Sub
 
 
-    Private Sub OnRadioOptionFourChanged(ByVal sender As Object, ByVal e As EventArgs)
-        If GetFontRadioLarge.Checked Then
-            GetUserInput.Enabled = True
-            GetSearchBox.Enabled = True
-            GetSecondaryToggleCheck.Enabled = True
-            If GetSecondaryToggleCheck.Checked Then
-                GetSecondaryTextInput.Enabled = True
-                GetNameInput.Enabled = True
+    Private Sub OnHttpRadioChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If GetHttpRadio.Checked Then
+            GetHostNameInput.Enabled = True
+            GetHostPortInput.Enabled = True
+            GetProxyAuthenticationCheck.Enabled = True
+            If GetProxyAuthenticationCheck.Checked Then
+                GetProxyUsernameInput.Enabled = True
+                GetProxyPasswordInput.Enabled = True
             Else
-                GetSecondaryTextInput.Enabled = False
-                GetNameInput.Enabled = False
+                GetProxyUsernameInput.Enabled = False
+                GetProxyPasswordInput.Enabled = False
             End If
         End If
     End Sub
 
 
     ''' <summary>
-    ''' When none of the four radios is checked, that is the dark radio, both dependent inputs stay
-    ''' disabled whatever the toggle says.
+    ''' When none of the four radios is checked, that is the no-proxy radio, both dependent inputs
+    ''' stay disabled whatever the authentication check says.
     ''' </summary>
-    Private Sub OnSecondaryToggleChanged(ByVal sender As Object, ByVal e As EventArgs)
-        If GetSecondaryToggleCheck.Checked Then
-            If GetThemeRadioLight.Checked Then
-                GetSecondaryTextInput.Enabled = True
-                GetNameInput.Enabled = False
-            ElseIf GetThemeRadioSystem.Checked Then
-                GetSecondaryTextInput.Enabled = True
-                GetNameInput.Enabled = False
-            ElseIf GetFontRadioSmall.Checked Then
-                GetSecondaryTextInput.Enabled = True
-                GetNameInput.Enabled = True
-            ElseIf GetFontRadioLarge.Checked Then
-                GetSecondaryTextInput.Enabled = True
-                GetNameInput.Enabled = True
+    Private Sub OnProxyAuthenticationChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If GetProxyAuthenticationCheck.Checked Then
+            If GetSocks4Radio.Checked Then
+                GetProxyUsernameInput.Enabled = True
+                GetProxyPasswordInput.Enabled = False
+            ElseIf GetSocks4aRadio.Checked Then
+                GetProxyUsernameInput.Enabled = True
+                GetProxyPasswordInput.Enabled = False
+            ElseIf GetSocks5Radio.Checked Then
+                GetProxyUsernameInput.Enabled = True
+                GetProxyPasswordInput.Enabled = True
+            ElseIf GetHttpRadio.Checked Then
+                GetProxyUsernameInput.Enabled = True
+                GetProxyPasswordInput.Enabled = True
             Else
-                GetSecondaryTextInput.Enabled = False
-                GetNameInput.Enabled = False
+                GetProxyUsernameInput.Enabled = False
+                GetProxyPasswordInput.Enabled = False
             End If
         Else
-            GetSecondaryTextInput.Enabled = False
-            GetNameInput.Enabled = False
+            GetProxyUsernameInput.Enabled = False
+            GetProxyPasswordInput.Enabled = False
         End If
     End Sub
 
@@ -317,7 +317,7 @@ Partial Friend Class SettingsForm
         ' Ctrl+A (Select All)
         If e.Control And e.KeyCode = Keys.A Then
             CType(sender, TextBox).SelectAll()
-            _loaded = True
+            _selectAllPressed = True
         End If
     End Sub
 
@@ -329,9 +329,9 @@ Partial Friend Class SettingsForm
     ''' </summary>
     Private Sub OnTextBoxKeyPressSuppressAfterSelectAll(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles TextBoxIpHostname.KeyPress
         ' (Ctrl+)A (Select All)
-        If _loaded Then
+        If _selectAllPressed Then
             e.Handled = True
-            _loaded = False
+            _selectAllPressed = False
             Return
         End If
     End Sub
@@ -339,13 +339,13 @@ Partial Friend Class SettingsForm
 #End Region
 
 
-#Region "DownloadLimit"
+#Region "HostPort"
 
     Private Sub OnDigitsOnlyKeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
         ' (Ctrl+)A (Select All)
-        If _loaded Then
+        If _selectAllPressed Then
             e.Handled = True
-            _loaded = False
+            _selectAllPressed = False
             Return
         End If
 
@@ -366,50 +366,50 @@ Partial Friend Class SettingsForm
     ''' Empty text becomes "0" and anything above 99999 is capped, so "123456" becomes "99999". Text
     ''' that CULng cannot convert, such as a number above UInt64.MaxValue, is reset to "80".
     ''' </summary>
-    Private Sub OnMaxValueLeave(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnHostPortLeave(ByVal sender As Object, ByVal e As EventArgs)
         ' If empty
-        If GetSearchBox.Text = Nothing Then
-            GetSearchBox.Text = 0
+        If GetHostPortInput.Text = Nothing Then
+            GetHostPortInput.Text = 0
         End If
 
         Try
             ' Limit number of characters
-            If CULng(GetSearchBox.Text) > 99999 Then
-                GetSearchBox.Text = 99999
+            If CULng(GetHostPortInput.Text) > 99999 Then
+                GetHostPortInput.Text = 99999
             End If
         Catch
-            GetSearchBox.Text = 80
+            GetHostPortInput.Text = 80
         End Try
     End Sub
 
 #End Region
 
 
-#Region "DiskSpace"
+#Region "Speeds"
 
-    Private Sub OnKeyDownSelectAllFirst(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub OnUploadSpeedKeyDownSelectAll(ByVal sender As Object, ByVal e As KeyEventArgs)
         ' Ctrl+A (Select All)
         If e.Control And e.KeyCode = Keys.A Then
             CType(sender, TextBox).SelectAll()
-            _loaded = True
+            _selectAllPressed = True
         End If
     End Sub
 
 
-    Private Sub OnKeyDownSelectAllSecond(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub OnDownloadSpeedKeyDownSelectAll(ByVal sender As Object, ByVal e As KeyEventArgs)
         ' Ctrl+A (Select All)
         If e.Control And e.KeyCode = Keys.A Then
             CType(sender, TextBox).SelectAll()
-            _loaded = True
+            _selectAllPressed = True
         End If
     End Sub
 
 
-    Private Sub OnDigitsOnlyKeyPressSecond(ByVal sender As Object, ByVal e As KeyPressEventArgs)
+    Private Sub OnSpeedDigitsOnlyKeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
         ' (Ctrl+)A (Select All)
-        If _loaded Then
+        If _selectAllPressed Then
             e.Handled = True
-            _loaded = False
+            _selectAllPressed = False
             Return
         End If
 
@@ -428,9 +428,9 @@ Partial Friend Class SettingsForm
 
     Private Sub OnDecimalKeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
         ' (Ctrl+)A (Select All)
-        If _loaded Then
+        If _selectAllPressed Then
             e.Handled = True
-            _loaded = False
+            _selectAllPressed = False
             Return
         End If
 
@@ -458,102 +458,102 @@ Partial Friend Class SettingsForm
 
     Private Sub OnPercentLeave(ByVal sender As Object, ByVal e As System.EventArgs)
         ' If empty
-        If GetFilterBox.Text = Nothing Then
-            GetFilterBox.Text = 0
+        If GetDoneInput.Text = Nothing Then
+            GetDoneInput.Text = 0
         End If
 
         ' Limit
         Try
             ' The invariant culture makes "." the decimal separator. "150.5" becomes "100", and
             ' text that does not parse, such as "1.2.3", becomes "0".
-            If Convert.ToSingle(GetFilterBox.Text, System.Globalization.CultureInfo.InvariantCulture.NumberFormat) > 100 Then ' 100% (upper limit)
-                GetFilterBox.Text = 100
+            If Convert.ToSingle(GetDoneInput.Text, System.Globalization.CultureInfo.InvariantCulture.NumberFormat) > 100 Then ' 100% (upper limit)
+                GetDoneInput.Text = 100
             End If
         Catch
-            GetFilterBox.Text = 0
+            GetDoneInput.Text = 0
         End Try
     End Sub
 
 
-    Private Sub OnSizeLeaveLimit(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnUploadSpeedLeave(ByVal sender As Object, ByVal e As System.EventArgs)
         ' If empty
-        If GetKeyInput.Text = Nothing Then
-            GetKeyInput.Text = 0
+        If GetUploadSpeedInput.Text = Nothing Then
+            GetUploadSpeedInput.Text = 0
         End If
 
         Try
             ' Limit
-            If CULng(GetKeyInput.Text) > Limits.FirstSizeLimit Then
-                GetKeyInput.Text = Limits.FirstSizeLimit
+            If CULng(GetUploadSpeedInput.Text) > Limits.MaxUploadSpeed Then
+                GetUploadSpeedInput.Text = Limits.MaxUploadSpeed
             End If
 
             ' Update unit field
-            GetNoteLabel.Text = SystemInfo.FormatByteSize(CULng(GetKeyInput.Text), True)
+            GetUploadSpeedEqualsLabel.Text = SystemInfo.FormatByteSize(CULng(GetUploadSpeedInput.Text), True)
         Catch
-            GetKeyInput.Text = 0
+            GetUploadSpeedInput.Text = 0
 
             ' Update unit field
-            GetNoteLabel.Text = SystemInfo.FormatByteSize(CULng(GetKeyInput.Text), True)
+            GetUploadSpeedEqualsLabel.Text = SystemInfo.FormatByteSize(CULng(GetUploadSpeedInput.Text), True)
         End Try
     End Sub
 
 
-    Private Sub OnSecondSizeLeaveLimit(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnDownloadSpeedLeave(ByVal sender As Object, ByVal e As System.EventArgs)
         ' If empty
-        If GetSecondSizeInput.Text = Nothing Then
-            GetSecondSizeInput.Text = 0
+        If GetDownloadSpeedInput.Text = Nothing Then
+            GetDownloadSpeedInput.Text = 0
         End If
 
         Try
             ' Limit
-            If CULng(GetSecondSizeInput.Text) > Limits.SecondSizeLimit Then
-                GetSecondSizeInput.Text = Limits.SecondSizeLimit
+            If CULng(GetDownloadSpeedInput.Text) > Limits.MaxDownloadSpeed Then
+                GetDownloadSpeedInput.Text = Limits.MaxDownloadSpeed
             End If
 
             ' Update unit field
-            GetWarningLabel.Text = SystemInfo.FormatByteSize(CULng(GetSecondSizeInput.Text), True)
+            GetDownloadSpeedEqualsLabel.Text = SystemInfo.FormatByteSize(CULng(GetDownloadSpeedInput.Text), True)
         Catch
-            GetSecondSizeInput.Text = 0
+            GetDownloadSpeedInput.Text = 0
 
             ' Update unit field
-            GetWarningLabel.Text = SystemInfo.FormatByteSize(CULng(GetSecondSizeInput.Text), True)
+            GetDownloadSpeedEqualsLabel.Text = SystemInfo.FormatByteSize(CULng(GetDownloadSpeedInput.Text), True)
         End Try
     End Sub
 
 
     ''' <summary>
-    ''' The filter box is editable only while the custom radio is checked. The first two radios only
-    ''' disable it, and the third handler enables it.
+    ''' The done box is editable only while the custom radio is checked. The leecher and seeder radios
+    ''' only disable it, and the custom handler enables it.
     ''' </summary>
-    Private Sub OnFirstRadioDisableInput(ByVal sender As Object, ByVal e As EventArgs)
-        If GetSortRadioName.Checked Then
-            GetFilterBox.Enabled = False
+    Private Sub OnLeecherRadioDisableInput(ByVal sender As Object, ByVal e As EventArgs)
+        If GetLeecherRadio.Checked Then
+            GetDoneInput.Enabled = False
         End If
     End Sub
 
 
-    Private Sub OnSecondRadioDisableInput(ByVal sender As Object, ByVal e As EventArgs)
-        If GetSortRadioDate.Checked Then
-            GetFilterBox.Enabled = False
+    Private Sub OnSeederRadioDisableInput(ByVal sender As Object, ByVal e As EventArgs)
+        If GetSeederRadio.Checked Then
+            GetDoneInput.Enabled = False
         End If
     End Sub
 
 
-    Private Sub OnThirdRadioEnableInput(ByVal sender As Object, ByVal e As EventArgs)
-        If GetSortRadioCustom.Checked Then
-            GetFilterBox.Enabled = True
+    Private Sub OnCustomRadioEnableInput(ByVal sender As Object, ByVal e As EventArgs)
+        If GetCustomRadio.Checked Then
+            GetDoneInput.Enabled = True
         End If
     End Sub
 
 
     ''' <summary>
-    ''' Only the Enabled state of the auto-save box follows this check. Its Checked value is kept.
+    ''' Only the Enabled state of the tray notification box follows this check. Its Checked value is kept.
     ''' </summary>
-    Private Sub OnToggleEnablesSubOption(ByVal sender As Object, ByVal e As EventArgs)
-        If GetCompactViewCheck.Checked Then
-            GetAutoSaveCheck.Enabled = True
+    Private Sub OnMinimizeTrayEnablesNotification(ByVal sender As Object, ByVal e As EventArgs)
+        If GetMinimizeTrayCheck.Checked Then
+            GetMinimizedTrayNotificationCheck.Enabled = True
         Else
-            GetAutoSaveCheck.Enabled = False
+            GetMinimizedTrayNotificationCheck.Enabled = False
         End If
     End Sub
 
@@ -561,7 +561,7 @@ Partial Friend Class SettingsForm
     ''' <summary>
     ''' The same read as OnSelectedTabLoadReadme, but with no check on which tab is selected.
     ''' </summary>
-    Private Sub OnFormLoadReadFile(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnReloadReadFile(ByVal sender As Object, ByVal e As EventArgs)
         Try
             ' Open application readme file
             Using reader As New FileStream(IO.Path.Combine(Application.StartupPath, StringTable.Lookup(421077206)), FileMode.Open, FileAccess.Read)
@@ -587,33 +587,33 @@ Partial Friend Class SettingsForm
     ''' </summary>
     Private Sub OnApplyClick(ByVal sender As Object, ByVal e As EventArgs)
         Dim checks As New Dictionary(Of Integer, CheckBox) From {
-            {421082814, GetShowIconsCheck()}, {421082773, GetLogCheck()}, {421082732, GetUseProxyCheck()},
-            {421082689, GetVerboseCheck()}, {421082714, CheckBoxShowWafflesMethod}, {421082628, CheckBoxShowFlashMethod},
-            {421083108, GetDebugCheck()}, {421083121, CheckBoxShowConfirmationDelete}, {421083094, CheckBoxShowConfirmationExiting},
-            {421082856, CheckBoxShowLeftPanel}, {421082874, CheckBoxShowDetailsPanel}, {421082833, GetReadOnlyCheck()},
-            {421082796, GetHiddenCheck()}, {421082953, CheckBoxPortMapping}, {421083332, GetSecondaryToggleCheck()},
-            {421083282, GetRememberCheck()}, {421083622, GetEnableLoggingCheck()}, {421083559, GetCompactViewCheck()},
-            {421083568, GetAutoSaveCheck()}, {421083494, GetExtraOptionCheck()}, {421083531, GetSslCheck()},
-            {421083519, CheckBoxCloseToTray}, {421083467, GetCacheCheck()}, {421083445, CheckBoxShowHelp}}
+            {421082814, GetShowFavIconsCheck()}, {421082773, GetShowCopyMenuItemCheck()}, {421082732, GetShowUpdateMenuItemCheck()},
+            {421082689, GetShowLogTabCheck()}, {421082714, CheckBoxShowWafflesMethod}, {421082628, CheckBoxShowFlashMethod},
+            {421083108, GetShowScrapeMenuItemCheck()}, {421083121, CheckBoxShowConfirmationDelete}, {421083094, CheckBoxShowConfirmationExiting},
+            {421082856, CheckBoxShowLeftPanel}, {421082874, CheckBoxShowDetailsPanel}, {421082833, GetShowStatusBarCheck()},
+            {421082796, GetAlwaysShowTrayCheck()}, {421082953, CheckBoxPortMapping}, {421083332, GetProxyAuthenticationCheck()},
+            {421083282, GetGradualIncreaseCheck()}, {421083622, GetEnableLoggingCheck()}, {421083559, GetMinimizeTrayCheck()},
+            {421083568, GetMinimizedTrayNotificationCheck()}, {421083494, GetAllowAnyLoggingCheck()}, {421083531, GetShowToolbarPanelCheck()},
+            {421083519, CheckBoxCloseToTray}, {421083467, GetImproveMemoryConsumptionCheck()}, {421083445, CheckBoxShowHelp}}
         For Each pair As KeyValuePair(Of Integer, CheckBox) In checks
             SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(pair.Key), CStr(pair.Value.Checked))
         Next
 
-        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083019), CStr(GetModeRadioOne.Checked))
-        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083061), CStr(GetRetryCountInput.Value))
-        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421082977), CStr(GetPortInput.Value))
-        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421082999), CStr(GetTimeoutInput.Value))
-        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083644), CStr(GetMaxEntriesInput.Value))
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083019), CStr(GetRandomPortRadio.Checked))
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083061), CStr(GetFixedPortInput.Value))
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421082977), CStr(GetPortAInput.Value))
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421082999), CStr(GetPortBInput.Value))
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083644), CStr(GetSecondsUpdateInterfaceInput.Value))
         SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421082116), TextBoxIpHostname.Text)
-        Dim radios As RadioButton() = {GetThemeRadioDark, GetThemeRadioLight, GetThemeRadioSystem, GetFontRadioSmall, GetFontRadioLarge}
+        Dim radios As RadioButton() = {GetNoProxyRadio, GetSocks4Radio, GetSocks4aRadio, GetSocks5Radio, GetHttpRadio}
         SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421082918), CStr(Math.Max(0, Array.FindIndex(radios, Function(r) r.Checked))))
-        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421082881), GetUserInput.Text)
-        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421082904), GetSearchBox.Text)
-        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083352), GetSecondaryTextInput.Text)
-        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083327), GetNameInput.Text)
-        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083249), GetKeyInput.Text)
-        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083230), GetSecondSizeInput.Text)
-        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083137), If(GetSortRadioCustom.Checked, GetFilterBox.Text, If(GetSortRadioDate.Checked, "100", "0")))
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421082881), GetHostNameInput.Text)
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421082904), GetHostPortInput.Text)
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083352), GetProxyUsernameInput.Text)
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083327), GetProxyPasswordInput.Text)
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083249), GetUploadSpeedInput.Text)
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083230), GetDownloadSpeedInput.Text)
+        SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421083137), If(GetCustomRadio.Checked, GetDoneInput.Text, If(GetSeederRadio.Checked, "100", "0")))
         SettingsStore2.SettingsStore.Save()
     End Sub
 

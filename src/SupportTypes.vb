@@ -54,8 +54,6 @@ End Module
 Friend NotInheritable Class Limits
     Friend Const MaxUploadSpeed As UInt32 = 1572864
     Friend Const MaxDownloadSpeed As UInt32 = 2621440
-    Friend Const FirstSizeLimit As UInt32 = MaxUploadSpeed
-    Friend Const SecondSizeLimit As UInt32 = MaxDownloadSpeed
 
     ''' <summary>The rule of the speed boxes: empty or not a number is 0, above the cap is the cap.</summary>
     Friend Shared Function LimitSpeed(ByVal box As TextBox, ByVal equals As Label, ByVal cap As UInt32) As UInt32

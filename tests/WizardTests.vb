@@ -100,8 +100,8 @@ Public Class WizardTests
         SetSetting(421083282, "True")
         Using form As New AddTorrentWizardForm()
             form.Show()
-            Assert.Equal(CStr(Limits.FirstSizeLimit), form.UploadSpeedTextBox.Text)
-            Assert.Equal(SystemInfo.FormatByteSize(Limits.FirstSizeLimit, True), form.UploadSpeedEqualsLabel.Text)
+            Assert.Equal(CStr(Limits.MaxUploadSpeed), form.UploadSpeedTextBox.Text)
+            Assert.Equal(SystemInfo.FormatByteSize(Limits.MaxUploadSpeed, True), form.UploadSpeedEqualsLabel.Text)
             Assert.Equal("0", form.DownloadSpeedTextBox.Text)
             Assert.True(form.GradualIncreaseCheckBox.Checked)
             form.WizardTabs.SelectedTab = form.OptionsTab
@@ -152,7 +152,7 @@ Public Class WizardTests
             Assert.Equal(2, GlobalState.Session.Count)
         Next
         Dim item As HashedItem = GlobalState.Session.GetItem(1)
-        Assert.Equal({"y", "tag", "1024", CStr(Limits.SecondSizeLimit), folder}, {item.tName, item.tTags, CStr(item.tMaxUploadSpeed), CStr(item.tMaxDownloadSpeed), item.tLocalFolder})
+        Assert.Equal({"y", "tag", "1024", CStr(Limits.MaxDownloadSpeed), folder}, {item.tName, item.tTags, CStr(item.tMaxUploadSpeed), CStr(item.tMaxDownloadSpeed), item.tLocalFolder})
         Assert.True(item.IsPaused())
         Assert.Equal(40.0, item.tPercentDone)
     End Sub
