@@ -69,7 +69,7 @@ Partial Friend NotInheritable Class AddTorrentWizardForm
                 row.Reader = New ArchiveReader(filePath)
                 row.Name = row.Reader.GetDisplayName()
                 row.Hash = BitConverter.ToString(row.Reader.GetHash()).Replace("-", String.Empty)
-                row.Announce = row.Reader.GetEntryName()
+                row.Announce = row.Reader.GetAnnounceUrl()
                 row.Size = SystemInfo.FormatByteSize(row.Reader.GetTotalSize(), False)
             Catch ex As Exception
                 row = New TorrentRow With {.FilePath = filePath, .Name = Path.GetFileName(filePath), .Exception = ex.Message}

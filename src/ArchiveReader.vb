@@ -2,16 +2,16 @@ Imports System.Security.Cryptography
 Imports System.Text
 
 ''' <summary>
-''' Holds a parsed metadata dictionary and the values derived from it on Load: total size, a hash
-''' and a size value. The parameterless constructor starts with an empty dictionary and no derived
+''' Holds a parsed metadata dictionary and the values derived from it on Load: total size, the info
+''' hash and the piece length. The parameterless constructor starts with an empty dictionary and no derived
 ''' values.
 ''' </summary>
 Friend Class ArchiveReader
     Private myTotalTorrentSize As ULong
     Private myHashTable As SortedList
-    Private myPartialSize As Long
+    Private myPieceLength As Long
 
-    Private myHashWhenBencoded() As Byte
+    Private myInfoHash() As Byte
 
     ''' <summary>
     ''' Every key's text uses this until ProcessTorrent picks the encoding named in the file.
@@ -46,12 +46,12 @@ Friend Class ArchiveReader
     End Function
 
 
-    Friend Function GetInfoHash() As SortedList
+    Friend Function GetInfoDictionary() As SortedList
         Return DirectCast(myHashTable(StringTable.Lookup(421081145)), SortedList)
     End Function
 
     Friend Function GetHash() As Byte()
-        Return myHashWhenBencoded
+        Return myInfoHash
     End Function
 
 
@@ -65,18 +65,18 @@ Friend Class ArchiveReader
     End Function
 
 
-    Friend Function GetEntryName() As String
+    Friend Function GetAnnounceUrl() As String
         ' ProcessTorrent throws when this key is absent, so after Load this read does not fail on
         ' a missing key.
         Return myEncoding.GetString(DirectCast(myHashTable(StringTable.Lookup(421081111)), Byte()))
     End Function
 
 
-    Friend Sub SetEntryName(ByVal entryName As String)
-        myHashTable(StringTable.Lookup(421081111)) = myEncoding.GetBytes(entryName)
+    Friend Sub SetAnnounceUrl(ByVal announceUrl As String)
+        myHashTable(StringTable.Lookup(421081111)) = myEncoding.GetBytes(announceUrl)
     End Sub
 
-    Friend Function GetItemTexts() As List(Of String)
+    Friend Function GetTrackers() As List(Of String)
         Dim AllTrackers As New List(Of String)
 
         For Each Tier In DirectCast(myHashTable(StringTable.Lookup(421081572)), IEnumerable)
@@ -88,7 +88,7 @@ Friend Class ArchiveReader
     End Function
 
 
-    Friend Function GetOptionalText() As String
+    Friend Function GetComment() As String
 
         If myHashTable.Contains(StringTable.Lookup(421081584)) Then
             Return myEncoding.GetString(DirectCast(myHashTable(StringTable.Lookup(421081584)), Byte()))
@@ -99,8 +99,8 @@ Friend Class ArchiveReader
     End Function
 
 
-    Friend Function GetTimestamp() As Long
-        Return myPartialSize
+    Friend Function GetPieceLength() As Long
+        Return myPieceLength
     End Function
 
 
@@ -144,11 +144,11 @@ Friend Class ArchiveReader
 
         Dim allInfoSection As SortedList = DirectCast(myHashTable(StringTable.Lookup(421081145)), SortedList)
 
-        myPartialSize = CType(allInfoSection(StringTable.Lookup(421081453)), Long)
+        myPieceLength = CType(allInfoSection(StringTable.Lookup(421081453)), Long)
 
         Dim sha As SHA1 = New SHA1CryptoServiceProvider()
         ' The hash covers the re-encoded dictionary, not a slice of the file bytes.
-        myHashWhenBencoded = sha.ComputeHash(ArchiveIo.BencodeObject(myHashTable(StringTable.Lookup(421081145))))
+        myInfoHash = sha.ComputeHash(ArchiveIo.BencodeObject(myHashTable(StringTable.Lookup(421081145))))
         If Not allInfoSection.Contains(StringTable.Lookup(421081470)) Then Throw New Exception(StringTable.Lookup(421081421))
 
         Dim pieces() As Byte = DirectCast(allInfoSection(StringTable.Lookup(421081470)), Byte())

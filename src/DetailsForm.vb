@@ -8,22 +8,22 @@ Partial Friend NotInheritable Class DetailsForm
         labelName.Text = item.tName
         labelHash.Text = item.tHash
         labelSize.Text = SystemInfo.FormatByteSize(item.tSize, False)
-        labelPieceLength.Text = SystemInfo.FormatByteSize(CULng(item.Torrent.GetTimestamp()), False)
-        labelComment.Text = item.Torrent.GetOptionalText()
+        labelPieceLength.Text = SystemInfo.FormatByteSize(CULng(item.Torrent.GetPieceLength()), False)
+        labelComment.Text = item.Torrent.GetComment()
         labelUploaded.Text = SystemInfo.FormatByteSize(item.tUploaded, False)
         labelDownloaded.Text = SystemInfo.FormatByteSize(item.tDownloaded, False)
         labelLeft.Text = SystemInfo.FormatByteSize(item.tTotalBytesLeft, False)
-        textBoxAnnounceUrl.Text = item.Torrent.GetEntryName()
+        textBoxAnnounceUrl.Text = item.Torrent.GetAnnounceUrl()
         listBoxTrackers.Items.Clear()
         Try
-            listBoxTrackers.Items.AddRange(item.Torrent.GetItemTexts().ToArray())
+            listBoxTrackers.Items.AddRange(item.Torrent.GetTrackers().ToArray())
         Catch
-            ' GetItemTexts throws when the torrent has no announce-list: none are shown.
+            ' GetTrackers throws when the torrent has no announce-list: none are shown.
         End Try
     End Sub
 
     Private Sub mclOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mclOK.Click
-        myItem.Torrent.SetEntryName(textBoxAnnounceUrl.Text)
+        myItem.Torrent.SetAnnounceUrl(textBoxAnnounceUrl.Text)
         myItem.SaveState()
     End Sub
 

@@ -73,7 +73,7 @@ Friend NotInheritable Class HashedItem
 
     Friend ReadOnly Property tAnnounceUrl As String
         Get
-            Return Torrent.GetEntryName()
+            Return Torrent.GetAnnounceUrl()
         End Get
     End Property
 
@@ -89,7 +89,7 @@ Friend NotInheritable Class HashedItem
 
     ''' <summary>Each file of the torrent as its full local path and its length.</summary>
     Private Function GetFiles() As List(Of KeyValuePair(Of String, Long))
-        Dim info As SortedList = Torrent.GetInfoHash()
+        Dim info As SortedList = Torrent.GetInfoDictionary()
         Dim name As String = Encoding.UTF8.GetString(DirectCast(info(StringTable.Lookup(421081090)), Byte()))
         Dim files As New List(Of KeyValuePair(Of String, Long))
         If info.Contains(StringTable.Lookup(421081559)) Then
@@ -140,8 +140,8 @@ Friend NotInheritable Class HashedItem
 
     ''' <summary>Sets bytes left from the local pieces that match the torrent's piece hashes.</summary>
     Friend Sub Verify()
-        Dim pieceLength As Integer = CInt(Torrent.GetTimestamp())
-        Dim hashes As Byte() = DirectCast(Torrent.GetInfoHash()(StringTable.Lookup(421081470)), Byte())
+        Dim pieceLength As Integer = CInt(Torrent.GetPieceLength())
+        Dim hashes As Byte() = DirectCast(Torrent.GetInfoDictionary()(StringTable.Lookup(421081470)), Byte())
         Dim buffer(pieceLength - 1) As Byte
         Dim filled As Integer = 0, piece As Integer = 0, pieceOk As Boolean = True, good As ULong = 0
         Dim sha As SHA1 = SHA1.Create()

@@ -150,7 +150,7 @@ Public Class DialogsTests
                                                            dialog.mclOK.PerformClick()
                                                        End Sub)
         Assert.Equal(DialogResult.OK, result)
-        Assert.Equal("http://c/announce", item.Torrent.GetEntryName())
+        Assert.Equal("http://c/announce", item.Torrent.GetAnnounceUrl())
     End Sub
 
     <Fact>
@@ -166,7 +166,7 @@ Public Class DialogsTests
                                                            dialog.mclClose.PerformClick()
                                                        End Sub)
         Assert.Equal(DialogResult.Cancel, result)
-        Assert.Equal("http://d/announce", item.Torrent.GetEntryName())
+        Assert.Equal("http://d/announce", item.Torrent.GetAnnounceUrl())
     End Sub
 
 End Class

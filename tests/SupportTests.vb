@@ -158,8 +158,8 @@ Public Class SupportTests
         Dim reader As New ArchiveReader(singleFile)
         Assert.Equal("data", reader.GetDisplayName())
         Assert.Equal(1234UL, reader.GetTotalSize())
-        Assert.Equal("http://127.0.0.1:1/announce", reader.GetEntryName())
-        Assert.Equal("a comment", reader.GetOptionalText())
+        Assert.Equal("http://127.0.0.1:1/announce", reader.GetAnnounceUrl())
+        Assert.Equal("a comment", reader.GetComment())
         Assert.Equal(SHA1.Create().ComputeHash(ArchiveIo.BencodeObject(torrent(StringTable.Lookup(421081145)))), reader.GetHash())
         reader.Save(Path.Combine(folder, "copy.torrent"))
         Assert.Equal(reader.GetHash(), New ArchiveReader(Path.Combine(folder, "copy.torrent")).GetHash())
@@ -170,7 +170,7 @@ Public Class SupportTests
         ArchiveIo.SaveFile(multi, torrent)
         reader = New ArchiveReader(multi)
         Assert.Equal(350UL, reader.GetTotalSize())
-        Assert.Equal({"http://127.0.0.1:2/a", "http://127.0.0.1:3/b"}, reader.GetItemTexts())
+        Assert.Equal({"http://127.0.0.1:2/a", "http://127.0.0.1:3/b"}, reader.GetTrackers())
         Directory.Delete(folder, True)
     End Sub
 
