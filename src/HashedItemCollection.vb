@@ -24,13 +24,13 @@ Friend NotInheritable Class HashedItemCollection
     End Sub ' New
 
     ' Find an item by its hash
-    Friend Function FindByHash(ByVal nIndex As String) As HashedItem
+    Friend Function FindByHash(ByVal hash As String) As HashedItem
 
         ' For each item in the collection
         For Each clsCurrentItem As HashedItem In Me
 
             ' If we found the one matching
-            If clsCurrentItem.tHash = nIndex Then
+            If clsCurrentItem.tHash = hash Then
 
                 ' Return the item
                 Return clsCurrentItem
@@ -44,7 +44,7 @@ Friend NotInheritable Class HashedItemCollection
     End Function ' FindByHash
 
     ' Replace the item with the given hash
-    Friend Sub ReplaceByHash(ByVal nIndex As String, ByVal Value As HashedItem)
+    Friend Sub ReplaceByHash(ByVal hash As String, ByVal Value As HashedItem)
 
         ' A Nothing value is ignored. Only the first item with the hash is replaced, and nothing
         ' changes if none matches.
@@ -54,7 +54,7 @@ Friend NotInheritable Class HashedItemCollection
         For I As Integer = 0 To List.Count - 1
 
             ' If we found the one matching
-            If CType(List(I), HashedItem).tHash = nIndex Then
+            If CType(List(I), HashedItem).tHash = hash Then
 
                 ' Replace it
                 List(I) = Value
@@ -79,9 +79,7 @@ Friend NotInheritable Class HashedItemCollection
 
     ' Add an object to the end of the Collection
     Friend Function AddItem(ByVal value As HashedItem) As Integer
-        Dim I As Integer = List.Add(value)
-
-        Return I
+        Return List.Add(value)
     End Function ' AddItem
 
     ' Add a range of objects to the end of the collection
