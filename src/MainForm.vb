@@ -285,15 +285,15 @@ Partial Class MainForm
                 ' The dialog is told whether the download is complete, judged by zero bytes left
                 ' on the session's entry for this hash.
                 If GlobalState.Session.FindByHash(DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).tHash).tTotalBytesLeft > 0 Then
-                    MyProviders.GetForms().TorrentPropertiesForm().SetCompleted(False)
+                    My.Forms.TorrentPropertiesForm.SetCompleted(False)
                 Else
-                    MyProviders.GetForms().TorrentPropertiesForm().SetCompleted(True)
+                    My.Forms.TorrentPropertiesForm.SetCompleted(True)
                 End If
-                If MyProviders.GetForms().TorrentPropertiesForm().ShowDialog() = DialogResult.OK Then
+                If My.Forms.TorrentPropertiesForm.ShowDialog() = DialogResult.OK Then
                     ' SortedList.Clone makes a shallow copy, so the item does not hold the same
                     ' list instance the dialog keeps and reuses. The new state is saved right
                     ' after it is applied.
-                    DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).ApplyProperties(CType(MyProviders.GetForms().TorrentPropertiesForm().GetProperties().Clone(), SortedList))
+                    DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).ApplyProperties(CType(My.Forms.TorrentPropertiesForm.GetProperties().Clone(), SortedList))
                     DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).SaveState()
                     ShowSelectionLimits(sender, e)
 
@@ -310,18 +310,18 @@ Partial Class MainForm
                 ' A finished item has its three limit boxes disabled. Otherwise the info text
                 ' reports the percent done and the remaining size.
                 If DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).tTotalBytesLeft = 0 Then
-                    MyProviders.GetForms().SeedingLimitsForm().GetInfoLabel().Text = AppSettingsLoader.CurrentSettings.GetText(StringTable.Lookup(421106073), StringTable.Lookup(421106019))
-                    MyProviders.GetForms().SeedingLimitsForm().GetFirstLimitBox().Enabled = False
-                    MyProviders.GetForms().SeedingLimitsForm().GetSecondLimitBox().Enabled = False
-                    MyProviders.GetForms().SeedingLimitsForm().GetThirdLimitBox().Enabled = False
+                    My.Forms.SeedingLimitsForm.GetInfoLabel().Text = AppSettingsLoader.CurrentSettings.GetText(StringTable.Lookup(421106073), StringTable.Lookup(421106019))
+                    My.Forms.SeedingLimitsForm.GetFirstLimitBox().Enabled = False
+                    My.Forms.SeedingLimitsForm.GetSecondLimitBox().Enabled = False
+                    My.Forms.SeedingLimitsForm.GetThirdLimitBox().Enabled = False
                 Else
-                    MyProviders.GetForms().SeedingLimitsForm().GetInfoLabel().Text = String.Format(AppSettingsLoader.CurrentSettings.GetText(StringTable.Lookup(421105999), StringTable.Lookup(421106001)), DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).tPercentDone, SystemInfo.FormatByteSize(DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).tTotalBytesLeft, False))
-                    MyProviders.GetForms().SeedingLimitsForm().GetFirstLimitBox().Enabled = True
-                    MyProviders.GetForms().SeedingLimitsForm().GetSecondLimitBox().Enabled = True
-                    MyProviders.GetForms().SeedingLimitsForm().GetThirdLimitBox().Enabled = True
+                    My.Forms.SeedingLimitsForm.GetInfoLabel().Text = String.Format(AppSettingsLoader.CurrentSettings.GetText(StringTable.Lookup(421105999), StringTable.Lookup(421106001)), DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).tPercentDone, SystemInfo.FormatByteSize(DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).tTotalBytesLeft, False))
+                    My.Forms.SeedingLimitsForm.GetFirstLimitBox().Enabled = True
+                    My.Forms.SeedingLimitsForm.GetSecondLimitBox().Enabled = True
+                    My.Forms.SeedingLimitsForm.GetThirdLimitBox().Enabled = True
                 End If
-                If MyProviders.GetForms().SeedingLimitsForm().ShowDialog() = DialogResult.OK Then
-                    DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).SetSeedingLimits(MyProviders.GetForms().SeedingLimitsForm().GetFirstLimit(), MyProviders.GetForms().SeedingLimitsForm().GetSecondLimit(), MyProviders.GetForms().SeedingLimitsForm().GetThirdLimit())
+                If My.Forms.SeedingLimitsForm.ShowDialog() = DialogResult.OK Then
+                    DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).SetSeedingLimits(My.Forms.SeedingLimitsForm.GetFirstLimit(), My.Forms.SeedingLimitsForm.GetSecondLimit(), My.Forms.SeedingLimitsForm.GetThirdLimit())
                 End If
             End If
         End If
@@ -329,9 +329,9 @@ Partial Class MainForm
     Private Sub ShowTorrentDetails(ByVal sender As Object, ByVal e As EventArgs)
 
         If GetObjectListView().SelectedObjects.Count = 1 Then
-            MyProviders.GetForms().DetailsForm().LoadItem(DirectCast(GetObjectListView().SelectedObjects(0), HashedItem))
+            My.Forms.DetailsForm.LoadItem(DirectCast(GetObjectListView().SelectedObjects(0), HashedItem))
             ' The list is refreshed only when the dialog returns OK.
-            If MyProviders.GetForms().DetailsForm().ShowDialog() = DialogResult.OK Then
+            If My.Forms.DetailsForm.ShowDialog() = DialogResult.OK Then
                 GetObjectListView().RefreshObjects(GlobalState.Session)
             End If
         End If

@@ -115,10 +115,3 @@ Friend NotInheritable Class SystemInfo
         Return If(span.Days > 0, span.Days & "d " & clock, clock)
     End Function
 End Class
-
-''' <summary>The compiler's default form instances.</summary>
-Friend Module MyProviders
-    Friend Function GetForms() As My.MyProject.MyForms
-        Return My.Forms
-    End Function
-End Module

@@ -18,7 +18,7 @@ Partial Friend NotInheritable Class TorrentPropertiesForm
     End Function
 
     Private Sub TorrentPropertiesForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        Dim item As HashedItem = DirectCast(MyProviders.GetForms().MainForm.GetObjectListView().SelectedObject, HashedItem)
+        Dim item As HashedItem = DirectCast(My.Forms.MainForm.GetObjectListView().SelectedObject, HashedItem)
         textBoxUploadSpeed.Text = item.tMaxUploadSpeed
         textBoxDownloadSpeed.Text = item.tMaxDownloadSpeed
         checkBoxGradualIncrease.Checked = item.tGradualSpeeds

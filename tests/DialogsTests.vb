@@ -59,11 +59,11 @@ Public Class DialogsTests
         item.tTags = "linux"
         SettingsStore2.SettingsStore.SetValue(StringTable.Lookup(421082533), "False")
         SettingsStore2.SettingsStore.Save()
-        Dim main As MainForm = MyProviders.GetForms().MainForm
+        Dim main As MainForm = My.Forms.MainForm
         main.Show()
         main.GetObjectListView().SetObjects(New HashedItem() {item})
         main.GetObjectListView().Items(0).Selected = True
-        Dim dialog As TorrentPropertiesForm = MyProviders.GetForms().TorrentPropertiesForm
+        Dim dialog As TorrentPropertiesForm = My.Forms.TorrentPropertiesForm
         dialog.SetCompleted(True)
         Dim shown As Object() = Nothing
         Dim afterLeave As String = Nothing
@@ -92,7 +92,7 @@ Public Class DialogsTests
 
     <Fact>
     Public Sub SeedingLimitsParseAndCapTheBoxes()
-        Dim dialog As SeedingLimitsForm = MyProviders.GetForms().SeedingLimitsForm
+        Dim dialog As SeedingLimitsForm = My.Forms.SeedingLimitsForm
         dialog.GetInfoLabel().Text = "50% done"
         dialog.GetFirstLimitBox().Enabled = True
         dialog.GetSecondLimitBox().Enabled = True
@@ -112,7 +112,7 @@ Public Class DialogsTests
 
     <Fact>
     Public Sub SeedingLimitsOfAFinishedItemStayDisabledAndReadZero()
-        Dim dialog As SeedingLimitsForm = MyProviders.GetForms().SeedingLimitsForm
+        Dim dialog As SeedingLimitsForm = My.Forms.SeedingLimitsForm
         dialog.GetFirstLimitBox().Text = "40"
         dialog.GetSecondLimitBox().Text = "1000"
         dialog.GetThirdLimitBox().Text = "60"
@@ -140,7 +140,7 @@ Public Class DialogsTests
         item.tUploaded = 1024
         item.tDownloaded = 2048
         item.tTotalBytesLeft = 512
-        Dim dialog As DetailsForm = MyProviders.GetForms().DetailsForm
+        Dim dialog As DetailsForm = My.Forms.DetailsForm
         dialog.LoadItem(item)
         Assert.Equal({"disk.iso", "0A1B", SystemInfo.FormatByteSize(3000000, False), SystemInfo.FormatByteSize(16384, False), "made by the test", SystemInfo.FormatByteSize(1024, False), SystemInfo.FormatByteSize(2048, False), SystemInfo.FormatByteSize(512, False), "http://a/announce"},
                      {dialog.labelName.Text, dialog.labelHash.Text, dialog.labelSize.Text, dialog.labelPieceLength.Text, dialog.labelComment.Text, dialog.labelUploaded.Text, dialog.labelDownloaded.Text, dialog.labelLeft.Text, dialog.textBoxAnnounceUrl.Text})
@@ -155,7 +155,7 @@ Public Class DialogsTests
 
     <Fact>
     Public Sub DetailsCancelLeavesTheAnnounceUrlAndTheNextItemIsShownAfresh()
-        Dim dialog As DetailsForm = MyProviders.GetForms().DetailsForm
+        Dim dialog As DetailsForm = My.Forms.DetailsForm
         dialog.LoadItem(MakeItem("http://a/announce", "http://a/announce"))
         Dim item As HashedItem = MakeItem("http://d/announce")
         dialog.LoadItem(item)

@@ -25,7 +25,7 @@ Public Class MainFormTests
         SettingsStore.SetValue(L(421082533), "False")
         SettingsStore.SetValue(L(421083121), "False")
         SettingsStore.Save()
-        Dim f As MainForm = MyProviders.GetForms().MainForm
+        Dim f As MainForm = My.Forms.MainForm
         f.Show()
         f.RefreshTimer.Enabled = False
         GlobalState.Session.Clear()
@@ -190,7 +190,7 @@ Public Class MainFormTests
             Pick(f, 0)
             MenuShows(f)
             Answering(Sub() f.PropertiesMenuItem.PerformClick(), Press("Yes"), Sub(d) d.DialogResult = DialogResult.OK)
-            Dim p As SortedList = MyProviders.GetForms().TorrentPropertiesForm().GetProperties()
+            Dim p As SortedList = My.Forms.TorrentPropertiesForm.GetProperties()
             Assert.Equal({CStr(p(HashedItem.PropertyUploadSpeed)), CStr(p(HashedItem.PropertyTags))}, {CStr(a.tMaxUploadSpeed), a.tTags})
             a.tTotalBytesLeft = 0
             Dim boxEnabled As Boolean = True
@@ -268,7 +268,7 @@ Public Class MainFormTests
             Loop
             Assert.Equal("5000", f.ObjectListView.Items(0).SubItems(4).Text)
             Assert.Equal("Torrents: 2 Running: 0 Upload: 2.00 KB/s Download: 1.00 KB/s Uploaded: 4.88 KB, downloaded: 0 B", String.Join(" ", f.StatusBar.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text)))
-            Dim stats As StatsForm = MyProviders.GetForms().StatsForm
+            Dim stats As StatsForm = My.Forms.StatsForm
             Dim shown As String() = Nothing
             Answering(Sub() f.StatisticsMenuItem.PerformClick(), Sub(d)
                 shown = {stats.LabelRunningTime.Text, stats.LabelLaunches.Text}
@@ -312,7 +312,7 @@ Public Class MainFormTests
                 DirectCast(d, DifficultyDialog).MyCommandLinkNormal.PerformClick()
             End Sub)
             Assert.False(closeEnabled)
-            Assert.Equal({"False", "5", "5"}, {SettingsStore.GetValue(L(421082533)), SettingsStore.GetValue("Launches"), MyProviders.GetForms().StatsForm.LabelLaunches.Text})
+            Assert.Equal({"False", "5", "5"}, {SettingsStore.GetValue(L(421082533)), SettingsStore.GetValue("Launches"), My.Forms.StatsForm.LabelLaunches.Text})
             Assert.NotNull(GlobalState.Session.FindByHash(saved.tHash))
             Assert.Equal(GlobalState.Session.Count, f.ObjectListView.Items.Count)
         End Using
