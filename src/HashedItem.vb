@@ -213,8 +213,8 @@ Friend NotInheritable Class HashedItem
         tDownloaded += down
         tTotalBytesLeft -= down
         UpdatePercent()
-        AddToTotal(D0TotalUploadedBytes, tCurrentUploadSpeed)
-        AddToTotal(D0TotalDownloadedBytes, down)
+        AddToTotal(TotalUploadedBytes, tCurrentUploadSpeed)
+        AddToTotal(TotalDownloadedBytes, down)
         mySecondsToAnnounce -= 1
         If down > 0 AndAlso tTotalBytesLeft = 0 Then
             Announce("completed")

@@ -5,8 +5,8 @@ Imports System.Text
 ''' Keys of the program's running totals in the settings store.
 ''' </summary>
 Friend Module SettingsKeys
-    Friend Const D0TotalUploadedBytes As String = "TotalUploadedBytes"
-    Friend Const D0TotalDownloadedBytes As String = "TotalDownloadedBytes"
+    Friend Const TotalUploadedBytes As String = "TotalUploadedBytes"
+    Friend Const TotalDownloadedBytes As String = "TotalDownloadedBytes"
 End Module
 
 Namespace SettingsStore2

@@ -107,8 +107,8 @@ Public Class EngineTests
             Assert.True(item.IsPaused())
             item.tMaxUploadSpeed = 100
             item.tMaxDownloadSpeed = 50
-            SettingsStore2.SettingsStore.SetValue(D0TotalUploadedBytes, "1000")
-            SettingsStore2.SettingsStore.SetValue(D0TotalDownloadedBytes, "0")
+            SettingsStore2.SettingsStore.SetValue(TotalUploadedBytes, "1000")
+            SettingsStore2.SettingsStore.SetValue(TotalDownloadedBytes, "0")
             item.Start()
             Dim request = tracker.NextRequest()
             Assert.StartsWith("GET /announce?info_hash=", request)
@@ -117,8 +117,8 @@ Public Class EngineTests
             Assert.Contains("User-Agent: GenericClient/1.0", request)
             item.Tick()
             Assert.Equal({100UL, 50UL, 2950UL}, {item.tUploaded, item.tDownloaded, item.tTotalBytesLeft})
-            Assert.Equal("1100", SettingsStore2.SettingsStore.GetValue(D0TotalUploadedBytes))
-            Assert.Equal("50", SettingsStore2.SettingsStore.GetValue(D0TotalDownloadedBytes))
+            Assert.Equal("1100", SettingsStore2.SettingsStore.GetValue(TotalUploadedBytes))
+            Assert.Equal("50", SettingsStore2.SettingsStore.GetValue(TotalDownloadedBytes))
         End Using
     End Sub
 

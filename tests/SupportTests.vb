@@ -44,8 +44,8 @@ Public Class SupportTests
 
     <Fact>
     Public Sub StatisticsShowTotalsRatioRunningTimeAndLaunches()
-        SettingsStore2.SettingsStore.SetValue(D0TotalUploadedBytes, "2500")
-        SettingsStore2.SettingsStore.SetValue(D0TotalDownloadedBytes, "1000")
+        SettingsStore2.SettingsStore.SetValue(TotalUploadedBytes, "2500")
+        SettingsStore2.SettingsStore.SetValue(TotalDownloadedBytes, "1000")
         Dim stats As New StatsForm()
         stats.SetRunningTime(3661)
         stats.SetLaunches(3)
@@ -55,7 +55,7 @@ Public Class SupportTests
         Assert.Equal("01:01:01", stats.LabelRunningTime.Text)
         Assert.Equal("3", stats.LabelLaunches.Text)
         stats.Close()
-        SettingsStore2.SettingsStore.SetValue(D0TotalDownloadedBytes, "0")
+        SettingsStore2.SettingsStore.SetValue(TotalDownloadedBytes, "0")
         stats = New StatsForm()
         stats.Show()
         Assert.Equal("n.a.", stats.LabelTotalRatio.Text)
