@@ -42,10 +42,6 @@ Namespace SettingsStore2
             Return Encoding.UTF8.GetString(DirectCast(myValues(key), Byte()))
         End Function
 
-        Friend Shared Function GetItemValue(ByVal key As String) As Object
-            Return GetValue(key)
-        End Function
-
         Friend Shared Sub SetValue(ByVal key As String, ByVal value As String)
             If myValues Is Nothing Then Load()
             myValues(key) = Encoding.UTF8.GetBytes(If(value, String.Empty))

@@ -24,12 +24,12 @@ Partial Friend NotInheritable Class StatsForm
     End Sub
 
     Private Sub StatsForm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        LabelTotalUpload.Text = SystemInfo.FormatByteSize(CULng(SettingsStore2.SettingsStore.GetItemValue(TotalUploadedBytes)), False)
-        LabelTotalDownload.Text = SystemInfo.FormatByteSize(CULng(SettingsStore2.SettingsStore.GetItemValue(TotalDownloadedBytes)), False)
+        LabelTotalUpload.Text = SystemInfo.FormatByteSize(CULng(SettingsStore2.SettingsStore.GetValue(TotalUploadedBytes)), False)
+        LabelTotalDownload.Text = SystemInfo.FormatByteSize(CULng(SettingsStore2.SettingsStore.GetValue(TotalDownloadedBytes)), False)
         ' Zero downloaded bytes shows n.a. instead of dividing by zero; otherwise the ratio is
         ' uploaded over downloaded, rounded to three places, e.g. 2500 / 1000 gives 2.5.
-        If CDbl(SettingsStore2.SettingsStore.GetItemValue(TotalDownloadedBytes)) > 0 Then
-            LabelTotalRatio.Text = CStr(Math.Round(CDbl(SettingsStore2.SettingsStore.GetItemValue(TotalUploadedBytes)) / CDbl(SettingsStore2.SettingsStore.GetItemValue(TotalDownloadedBytes)), 3))
+        If CDbl(SettingsStore2.SettingsStore.GetValue(TotalDownloadedBytes)) > 0 Then
+            LabelTotalRatio.Text = CStr(Math.Round(CDbl(SettingsStore2.SettingsStore.GetValue(TotalUploadedBytes)) / CDbl(SettingsStore2.SettingsStore.GetValue(TotalDownloadedBytes)), 3))
         Else
             LabelTotalRatio.Text = "n.a."
         End If
