@@ -28,21 +28,21 @@ Partial Friend NotInheritable Class GradientButton
     ''' The subtitle drawn below the text.
     ''' </summary>
     ''' ====================================================================================================================
-    Private m_ActionName As String
+    Private m_Subtitle As String
 
     ' ====================================================================================================================
     ''' <summary>
     ''' The font to use for the subtitle.
     ''' </summary>
     ''' ====================================================================================================================
-    Private m_ActionNameFont As Font
+    Private m_SubtitleFont As Font
 
     ' ====================================================================================================================
     ''' <summary>
     ''' The color to use for the subtitle.
     ''' </summary>
     ''' ====================================================================================================================
-    Private m_ActionNameColor As Color
+    Private m_SubtitleColor As Color
 
     ' ====================================================================================================================
     ''' <summary>
@@ -71,9 +71,9 @@ Partial Friend NotInheritable Class GradientButton
         MyBase.AutoSize = False
         Font = New Font(StringTable.Lookup(421074483), 9.0F, FontStyle.Bold)
         ForeColor = Color.FromArgb(255, 50, 50, 50)
-        m_ActionName = StringTable.Lookup(421074432)
-        m_ActionNameFont = New Font(StringTable.Lookup(421074483), 9.0F)
-        m_ActionNameColor = Color.FromArgb(&HFF, 96, 96, 96)
+        m_Subtitle = StringTable.Lookup(421074432)
+        m_SubtitleFont = New Font(StringTable.Lookup(421074483), 9.0F)
+        m_SubtitleColor = Color.FromArgb(&HFF, 96, 96, 96)
     End Sub
 #End Region
 
@@ -206,22 +206,22 @@ Partial Friend NotInheritable Class GradientButton
         Dim nmap As New Bitmap(map.Width, map.Height)
 
         Using g As Graphics = Graphics.FromImage(nmap)
-            Dim gimg As ImageAttributes = Nothing
-            Dim gpts As ColorMatrix = Nothing
+            Dim attributes As ImageAttributes = Nothing
+            Dim matrix As ColorMatrix = Nothing
 
             ' Each row is an input channel and each column an output channel. R, G and B all
             ' become 0.3R + 0.59G + 0.11B, and alpha is scaled by 0.4. For example, opaque red
             ' (255,0,0,255) becomes about (76,76,76,102), a faint mid grey.
-            gpts = New ColorMatrix(New Single()() _
+            matrix = New ColorMatrix(New Single()() _
             {New Single() {.3F, .3F, .3F, 0, 0},
             New Single() {.59F, .59F, .59F, 0, 0},
             New Single() {.11F, .11F, .11F, 0, 0},
             New Single() {0, 0, 0, 0.4F, 0},
             New Single() {0, 0, 0, 0, 1}})
 
-            gimg = New ImageAttributes()
-            gimg.SetColorMatrix(gpts)
-            g.DrawImage(map, New Rectangle(0, 0, map.Width, map.Height), 0, 0, map.Width, map.Height, GraphicsUnit.Pixel, gimg)
+            attributes = New ImageAttributes()
+            attributes.SetColorMatrix(matrix)
+            g.DrawImage(map, New Rectangle(0, 0, map.Width, map.Height), 0, 0, map.Width, map.Height, GraphicsUnit.Pixel, attributes)
         End Using
 
         Return nmap
@@ -357,7 +357,7 @@ Partial Friend NotInheritable Class GradientButton
 
             ' With no subtitle, the caption is centred both ways. With a subtitle, the caption
             ' goes to the top-left so the subtitle fits below it.
-            If String.IsNullOrEmpty(m_ActionName) Then
+            If String.IsNullOrEmpty(m_Subtitle) Then
                 format.Alignment = StringAlignment.Center
                 format.LineAlignment = StringAlignment.Center
             Else
@@ -383,7 +383,7 @@ Partial Friend NotInheritable Class GradientButton
 
         ' The subtitle is drawn only when it is non-empty. It is centred vertically in whatever
         ' height the caption leaves.
-        If Not String.IsNullOrEmpty(m_ActionName) Then
+        If Not String.IsNullOrEmpty(m_Subtitle) Then
             Using format As New StringFormat()
                 format.Trimming = StringTrimming.EllipsisCharacter
                 format.Alignment = StringAlignment.Near
@@ -392,11 +392,11 @@ Partial Friend NotInheritable Class GradientButton
 
                 If state = ButtonState.Disabled Then
                     Using br As New SolidBrush(Color.FromArgb(220, 220, 220))
-                        graphics.DrawString(m_ActionName, m_ActionNameFont, br, contentArea, format)
+                        graphics.DrawString(m_Subtitle, m_SubtitleFont, br, contentArea, format)
                     End Using
                 Else
-                    Using br As New SolidBrush(m_ActionNameColor)
-                        graphics.DrawString(m_ActionName, m_ActionNameFont, br, contentArea, format)
+                    Using br As New SolidBrush(m_SubtitleColor)
+                        graphics.DrawString(m_Subtitle, m_SubtitleFont, br, contentArea, format)
                     End Using
                 End If
             End Using
@@ -540,28 +540,28 @@ Partial Friend NotInheritable Class GradientButton
 
 #Region " Public Methods "
     Public Function GetSubtitle() As String
-        Return m_ActionName
+        Return m_Subtitle
     End Function
 
     Public Sub SetSubtitle(value As String)
         ' The subtitle setters do not repaint, so a new value shows at the next repaint.
-        m_ActionName = value
+        m_Subtitle = value
     End Sub
 
     Public Function GetSubtitleFont() As Font
-        Return m_ActionNameFont
+        Return m_SubtitleFont
     End Function
 
     Public Sub SetSubtitleFont(value As Font)
-        m_ActionNameFont = value
+        m_SubtitleFont = value
     End Sub
 
     Public Function GetSubtitleColor() As Color
-        Return m_ActionNameColor
+        Return m_SubtitleColor
     End Function
 
     Public Sub SetSubtitleColor(value As Color)
-        m_ActionNameColor = value
+        m_SubtitleColor = value
     End Sub
 
     ''' <summary>
