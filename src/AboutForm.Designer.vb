@@ -25,18 +25,18 @@ Partial Class AboutForm
         Me.components = New System.ComponentModel.Container()
         Me.LinkGroupList = New System.Windows.Forms.LinkLabel()
         Me.LinkDeveloper = New System.Windows.Forms.LinkLabel()
-        Me.ProductLabel = New StyledLabel()
-        Me.VersionLabel = New StyledLabel()
-        Me.LinkWebsite = New System.Windows.Forms.LinkLabel()
+        Me.DedicationLabel = New StyledLabel()
+        Me.HelpersLabel = New StyledLabel()
+        Me.LinkNames = New System.Windows.Forms.LinkLabel()
         Me.LinkSbi = New System.Windows.Forms.LinkLabel()
         Me.LinkIcons = New System.Windows.Forms.LinkLabel()
-        Me.CompanyLabel = New StyledLabel()
+        Me.AdditionalThanksLabel = New StyledLabel()
         Me.CloseButton = New GradientButton()
         Me.TitleLabel = New StyledLabel()
-        Me.LinkHelp = New System.Windows.Forms.LinkLabel()
-        Me.LinkSupport = New System.Windows.Forms.LinkLabel()
-        Me.LinkForums = New System.Windows.Forms.LinkLabel()
-        Me.LinkDocs = New System.Windows.Forms.LinkLabel()
+        Me.LinkHomepage = New System.Windows.Forms.LinkLabel()
+        Me.LinkSyncfusion = New System.Windows.Forms.LinkLabel()
+        Me.LinkDevExpress = New System.Windows.Forms.LinkLabel()
+        Me.LinkHelperSite = New System.Windows.Forms.LinkLabel()
         Me.ToolTip = New System.Windows.Forms.ToolTip(Me.components)
         Dim TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
         TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
@@ -49,18 +49,18 @@ Partial Class AboutForm
         TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
         TableLayoutPanel1.Controls.Add(Me.LinkGroupList, 0, 6)
         TableLayoutPanel1.Controls.Add(Me.LinkDeveloper, 0, 5)
-        TableLayoutPanel1.Controls.Add(Me.ProductLabel, 0, 1)
-        TableLayoutPanel1.Controls.Add(Me.VersionLabel, 0, 3)
-        TableLayoutPanel1.Controls.Add(Me.LinkWebsite, 0, 2)
+        TableLayoutPanel1.Controls.Add(Me.DedicationLabel, 0, 1)
+        TableLayoutPanel1.Controls.Add(Me.HelpersLabel, 0, 3)
+        TableLayoutPanel1.Controls.Add(Me.LinkNames, 0, 2)
         TableLayoutPanel1.Controls.Add(Me.LinkSbi, 0, 12)
         TableLayoutPanel1.Controls.Add(Me.LinkIcons, 0, 4)
-        TableLayoutPanel1.Controls.Add(Me.CompanyLabel, 0, 11)
+        TableLayoutPanel1.Controls.Add(Me.AdditionalThanksLabel, 0, 11)
         TableLayoutPanel1.Controls.Add(Me.CloseButton, 0, 13)
         TableLayoutPanel1.Controls.Add(Me.TitleLabel, 0, 0)
-        TableLayoutPanel1.Controls.Add(Me.LinkHelp, 0, 7)
-        TableLayoutPanel1.Controls.Add(Me.LinkSupport, 0, 8)
-        TableLayoutPanel1.Controls.Add(Me.LinkForums, 0, 9)
-        TableLayoutPanel1.Controls.Add(Me.LinkDocs, 0, 10)
+        TableLayoutPanel1.Controls.Add(Me.LinkHomepage, 0, 7)
+        TableLayoutPanel1.Controls.Add(Me.LinkSyncfusion, 0, 8)
+        TableLayoutPanel1.Controls.Add(Me.LinkDevExpress, 0, 9)
+        TableLayoutPanel1.Controls.Add(Me.LinkHelperSite, 0, 10)
         TableLayoutPanel1.Dock = System.Windows.Forms.DockStyle.Fill
         TableLayoutPanel1.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         TableLayoutPanel1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
@@ -123,51 +123,51 @@ Partial Class AboutForm
         Me.ToolTip.SetToolTip(Me.LinkDeveloper, "http://www.smallbusinessicons.com/")
         Me.LinkDeveloper.VisitedLinkColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
         '
-        'ProductLabel
+        'DedicationLabel
         '
-        Me.ProductLabel.AutoSize = True
-        Me.ProductLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ProductLabel.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ProductLabel.ForeColor = System.Drawing.Color.DimGray
-        Me.ProductLabel.Location = New System.Drawing.Point(3, 40)
-        Me.ProductLabel.Margin = New System.Windows.Forms.Padding(3)
-        Me.ProductLabel.Name = "MyLabel1"
-        Me.ProductLabel.Padding = New System.Windows.Forms.Padding(3)
-        Me.ProductLabel.Size = New System.Drawing.Size(248, 21)
-        Me.ProductLabel.TabIndex = 0
-        Me.ProductLabel.Text = "Dedication and Thankyou:"
-        Me.ProductLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.DedicationLabel.AutoSize = True
+        Me.DedicationLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.DedicationLabel.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DedicationLabel.ForeColor = System.Drawing.Color.DimGray
+        Me.DedicationLabel.Location = New System.Drawing.Point(3, 40)
+        Me.DedicationLabel.Margin = New System.Windows.Forms.Padding(3)
+        Me.DedicationLabel.Name = "MyLabel1"
+        Me.DedicationLabel.Padding = New System.Windows.Forms.Padding(3)
+        Me.DedicationLabel.Size = New System.Drawing.Size(248, 21)
+        Me.DedicationLabel.TabIndex = 0
+        Me.DedicationLabel.Text = "Dedication and Thankyou:"
+        Me.DedicationLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'VersionLabel
+        'HelpersLabel
         '
-        Me.VersionLabel.AutoSize = True
-        Me.VersionLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.VersionLabel.ForeColor = System.Drawing.Color.DimGray
-        Me.VersionLabel.Location = New System.Drawing.Point(3, 98)
-        Me.VersionLabel.Margin = New System.Windows.Forms.Padding(3, 8, 3, 3)
-        Me.VersionLabel.Name = "MyLabel2"
-        Me.VersionLabel.Padding = New System.Windows.Forms.Padding(3)
-        Me.VersionLabel.Size = New System.Drawing.Size(248, 21)
-        Me.VersionLabel.TabIndex = 1
-        Me.VersionLabel.Text = "Without all of their help, mRatio wouldn't be possible:"
+        Me.HelpersLabel.AutoSize = True
+        Me.HelpersLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.HelpersLabel.ForeColor = System.Drawing.Color.DimGray
+        Me.HelpersLabel.Location = New System.Drawing.Point(3, 98)
+        Me.HelpersLabel.Margin = New System.Windows.Forms.Padding(3, 8, 3, 3)
+        Me.HelpersLabel.Name = "MyLabel2"
+        Me.HelpersLabel.Padding = New System.Windows.Forms.Padding(3)
+        Me.HelpersLabel.Size = New System.Drawing.Size(248, 21)
+        Me.HelpersLabel.TabIndex = 1
+        Me.HelpersLabel.Text = "Without all of their help, mRatio wouldn't be possible:"
         '
-        'LinkWebsite
+        'LinkNames
         '
-        Me.LinkWebsite.ActiveLinkColor = System.Drawing.Color.DarkGray
-        Me.LinkWebsite.AutoSize = True
-        Me.LinkWebsite.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.LinkWebsite.Font = New System.Drawing.Font("Segoe UI", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LinkWebsite.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.LinkWebsite.LinkBehavior = System.Windows.Forms.LinkBehavior.NeverUnderline
-        Me.LinkWebsite.LinkColor = System.Drawing.Color.RoyalBlue
-        Me.LinkWebsite.Location = New System.Drawing.Point(3, 67)
-        Me.LinkWebsite.Margin = New System.Windows.Forms.Padding(3)
-        Me.LinkWebsite.Name = "LinkLabelNames"
-        Me.LinkWebsite.Size = New System.Drawing.Size(248, 20)
-        Me.LinkWebsite.TabIndex = 2
-        Me.LinkWebsite.TabStop = True
-        Me.LinkWebsite.Text = "Sky_512, Nova_Ray, Quillon"
-        Me.LinkWebsite.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LinkNames.ActiveLinkColor = System.Drawing.Color.DarkGray
+        Me.LinkNames.AutoSize = True
+        Me.LinkNames.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.LinkNames.Font = New System.Drawing.Font("Segoe UI", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LinkNames.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.LinkNames.LinkBehavior = System.Windows.Forms.LinkBehavior.NeverUnderline
+        Me.LinkNames.LinkColor = System.Drawing.Color.RoyalBlue
+        Me.LinkNames.Location = New System.Drawing.Point(3, 67)
+        Me.LinkNames.Margin = New System.Windows.Forms.Padding(3)
+        Me.LinkNames.Name = "LinkLabelNames"
+        Me.LinkNames.Size = New System.Drawing.Size(248, 20)
+        Me.LinkNames.TabIndex = 2
+        Me.LinkNames.TabStop = True
+        Me.LinkNames.Text = "Sky_512, Nova_Ray, Quillon"
+        Me.LinkNames.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'LinkSbi
         '
@@ -206,19 +206,19 @@ Partial Class AboutForm
         Me.ToolTip.SetToolTip(Me.LinkIcons, "http://www.famfamfam.com")
         Me.LinkIcons.VisitedLinkColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
         '
-        'CompanyLabel
+        'AdditionalThanksLabel
         '
-        Me.CompanyLabel.AutoSize = True
-        Me.CompanyLabel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.CompanyLabel.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.CompanyLabel.ForeColor = System.Drawing.Color.DimGray
-        Me.CompanyLabel.Location = New System.Drawing.Point(3, 252)
-        Me.CompanyLabel.Margin = New System.Windows.Forms.Padding(3, 8, 3, 3)
-        Me.CompanyLabel.Name = "MyLabel3"
-        Me.CompanyLabel.Padding = New System.Windows.Forms.Padding(3)
-        Me.CompanyLabel.Size = New System.Drawing.Size(248, 21)
-        Me.CompanyLabel.TabIndex = 7
-        Me.CompanyLabel.Text = "Additional Thanks to:"
+        Me.AdditionalThanksLabel.AutoSize = True
+        Me.AdditionalThanksLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.AdditionalThanksLabel.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.AdditionalThanksLabel.ForeColor = System.Drawing.Color.DimGray
+        Me.AdditionalThanksLabel.Location = New System.Drawing.Point(3, 252)
+        Me.AdditionalThanksLabel.Margin = New System.Windows.Forms.Padding(3, 8, 3, 3)
+        Me.AdditionalThanksLabel.Name = "MyLabel3"
+        Me.AdditionalThanksLabel.Padding = New System.Windows.Forms.Padding(3)
+        Me.AdditionalThanksLabel.Size = New System.Drawing.Size(248, 21)
+        Me.AdditionalThanksLabel.TabIndex = 7
+        Me.AdditionalThanksLabel.Text = "Additional Thanks to:"
         '
         'CloseButton
         '
@@ -252,69 +252,69 @@ Partial Class AboutForm
         Me.TitleLabel.TabIndex = 26
         Me.TitleLabel.Text = "mRatio"
         '
-        'LinkHelp
+        'LinkHomepage
         '
-        Me.LinkHelp.ActiveLinkColor = System.Drawing.Color.DimGray
-        Me.LinkHelp.AutoSize = True
-        Me.LinkHelp.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.LinkHelp.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LinkHelp.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
-        Me.LinkHelp.LinkColor = System.Drawing.Color.Gray
-        Me.LinkHelp.Location = New System.Drawing.Point(3, 176)
-        Me.LinkHelp.Name = "LinkLabel1"
-        Me.LinkHelp.Size = New System.Drawing.Size(248, 17)
-        Me.LinkHelp.TabIndex = 29
-        Me.LinkHelp.TabStop = True
-        Me.LinkHelp.Text = "www.brilefen.com"
-        Me.LinkHelp.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LinkHomepage.ActiveLinkColor = System.Drawing.Color.DimGray
+        Me.LinkHomepage.AutoSize = True
+        Me.LinkHomepage.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.LinkHomepage.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LinkHomepage.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
+        Me.LinkHomepage.LinkColor = System.Drawing.Color.Gray
+        Me.LinkHomepage.Location = New System.Drawing.Point(3, 176)
+        Me.LinkHomepage.Name = "LinkLabel1"
+        Me.LinkHomepage.Size = New System.Drawing.Size(248, 17)
+        Me.LinkHomepage.TabIndex = 29
+        Me.LinkHomepage.TabStop = True
+        Me.LinkHomepage.Text = "www.brilefen.com"
+        Me.LinkHomepage.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'LinkSupport
+        'LinkSyncfusion
         '
-        Me.LinkSupport.ActiveLinkColor = System.Drawing.Color.DimGray
-        Me.LinkSupport.AutoSize = True
-        Me.LinkSupport.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.LinkSupport.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LinkSupport.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
-        Me.LinkSupport.LinkColor = System.Drawing.Color.Gray
-        Me.LinkSupport.Location = New System.Drawing.Point(3, 193)
-        Me.LinkSupport.Name = "LinkLabel2"
-        Me.LinkSupport.Size = New System.Drawing.Size(248, 17)
-        Me.LinkSupport.TabIndex = 30
-        Me.LinkSupport.TabStop = True
-        Me.LinkSupport.Text = "www.syncfusion.com"
-        Me.LinkSupport.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LinkSyncfusion.ActiveLinkColor = System.Drawing.Color.DimGray
+        Me.LinkSyncfusion.AutoSize = True
+        Me.LinkSyncfusion.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.LinkSyncfusion.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LinkSyncfusion.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
+        Me.LinkSyncfusion.LinkColor = System.Drawing.Color.Gray
+        Me.LinkSyncfusion.Location = New System.Drawing.Point(3, 193)
+        Me.LinkSyncfusion.Name = "LinkLabel2"
+        Me.LinkSyncfusion.Size = New System.Drawing.Size(248, 17)
+        Me.LinkSyncfusion.TabIndex = 30
+        Me.LinkSyncfusion.TabStop = True
+        Me.LinkSyncfusion.Text = "www.syncfusion.com"
+        Me.LinkSyncfusion.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'LinkForums
+        'LinkDevExpress
         '
-        Me.LinkForums.ActiveLinkColor = System.Drawing.Color.DimGray
-        Me.LinkForums.AutoSize = True
-        Me.LinkForums.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.LinkForums.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LinkForums.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
-        Me.LinkForums.LinkColor = System.Drawing.Color.Gray
-        Me.LinkForums.Location = New System.Drawing.Point(3, 210)
-        Me.LinkForums.Name = "LinkLabel3"
-        Me.LinkForums.Size = New System.Drawing.Size(248, 17)
-        Me.LinkForums.TabIndex = 31
-        Me.LinkForums.TabStop = True
-        Me.LinkForums.Text = "www.devexpress.com"
-        Me.LinkForums.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LinkDevExpress.ActiveLinkColor = System.Drawing.Color.DimGray
+        Me.LinkDevExpress.AutoSize = True
+        Me.LinkDevExpress.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.LinkDevExpress.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LinkDevExpress.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
+        Me.LinkDevExpress.LinkColor = System.Drawing.Color.Gray
+        Me.LinkDevExpress.Location = New System.Drawing.Point(3, 210)
+        Me.LinkDevExpress.Name = "LinkLabel3"
+        Me.LinkDevExpress.Size = New System.Drawing.Size(248, 17)
+        Me.LinkDevExpress.TabIndex = 31
+        Me.LinkDevExpress.TabStop = True
+        Me.LinkDevExpress.Text = "www.devexpress.com"
+        Me.LinkDevExpress.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'LinkDocs
+        'LinkHelperSite
         '
-        Me.LinkDocs.ActiveLinkColor = System.Drawing.Color.DimGray
-        Me.LinkDocs.AutoSize = True
-        Me.LinkDocs.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.LinkDocs.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LinkDocs.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
-        Me.LinkDocs.LinkColor = System.Drawing.Color.Gray
-        Me.LinkDocs.Location = New System.Drawing.Point(3, 227)
-        Me.LinkDocs.Name = "LinkLabel4"
-        Me.LinkDocs.Size = New System.Drawing.Size(248, 17)
-        Me.LinkDocs.TabIndex = 32
-        Me.LinkDocs.TabStop = True
-        Me.LinkDocs.Text = "www.helper-site.example"
-        Me.LinkDocs.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.LinkHelperSite.ActiveLinkColor = System.Drawing.Color.DimGray
+        Me.LinkHelperSite.AutoSize = True
+        Me.LinkHelperSite.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.LinkHelperSite.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LinkHelperSite.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
+        Me.LinkHelperSite.LinkColor = System.Drawing.Color.Gray
+        Me.LinkHelperSite.Location = New System.Drawing.Point(3, 227)
+        Me.LinkHelperSite.Name = "LinkLabel4"
+        Me.LinkHelperSite.Size = New System.Drawing.Size(248, 17)
+        Me.LinkHelperSite.TabIndex = 32
+        Me.LinkHelperSite.TabStop = True
+        Me.LinkHelperSite.Text = "www.helper-site.example"
+        Me.LinkHelperSite.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'ToolTip
         '
@@ -348,17 +348,17 @@ Partial Class AboutForm
     End Sub
     Friend WithEvents LinkIcons As System.Windows.Forms.LinkLabel
     Friend WithEvents LinkSbi As System.Windows.Forms.LinkLabel
-    Friend WithEvents ProductLabel As StyledLabel
-    Friend WithEvents VersionLabel As StyledLabel
-    Friend WithEvents LinkWebsite As System.Windows.Forms.LinkLabel
-    Friend WithEvents CompanyLabel As StyledLabel
+    Friend WithEvents DedicationLabel As StyledLabel
+    Friend WithEvents HelpersLabel As StyledLabel
+    Friend WithEvents LinkNames As System.Windows.Forms.LinkLabel
+    Friend WithEvents AdditionalThanksLabel As StyledLabel
     Friend WithEvents TitleLabel As StyledLabel
     Friend WithEvents LinkDeveloper As System.Windows.Forms.LinkLabel
     Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
-    Friend WithEvents LinkHelp As System.Windows.Forms.LinkLabel
-    Friend WithEvents LinkSupport As System.Windows.Forms.LinkLabel
-    Friend WithEvents LinkForums As System.Windows.Forms.LinkLabel
-    Friend WithEvents LinkDocs As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkHomepage As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkSyncfusion As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkDevExpress As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkHelperSite As System.Windows.Forms.LinkLabel
     Friend WithEvents LinkGroupList As System.Windows.Forms.LinkLabel
     Friend WithEvents CloseButton As GradientButton
 End Class
