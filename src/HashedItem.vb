@@ -366,10 +366,10 @@ Friend NotInheritable Class HashedItem
         Return item
     End Function
 
-    Friend Sub SetSeedingLimits(ByVal first As Double, ByVal second As ULong, ByVal third As UInteger)
-        myLimitPercent = first
-        myLimitBytes = second
-        myLimitMinutes = third
+    Friend Sub SetSeedingLimits(ByVal percent As Double, ByVal bytes As ULong, ByVal minutes As UInteger)
+        myLimitPercent = percent
+        myLimitBytes = bytes
+        myLimitMinutes = minutes
     End Sub
 
 End Class

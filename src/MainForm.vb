@@ -311,17 +311,17 @@ Partial Class MainForm
                 ' reports the percent done and the remaining size.
                 If DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).tTotalBytesLeft = 0 Then
                     My.Forms.SeedingLimitsForm.GetInfoLabel().Text = AppSettingsLoader.CurrentSettings.GetText(StringTable.Lookup(421106073), StringTable.Lookup(421106019))
-                    My.Forms.SeedingLimitsForm.GetFirstLimitBox().Enabled = False
-                    My.Forms.SeedingLimitsForm.GetSecondLimitBox().Enabled = False
-                    My.Forms.SeedingLimitsForm.GetThirdLimitBox().Enabled = False
+                    My.Forms.SeedingLimitsForm.GetPercentLimitBox().Enabled = False
+                    My.Forms.SeedingLimitsForm.GetBytesLimitBox().Enabled = False
+                    My.Forms.SeedingLimitsForm.GetMinutesLimitBox().Enabled = False
                 Else
                     My.Forms.SeedingLimitsForm.GetInfoLabel().Text = String.Format(AppSettingsLoader.CurrentSettings.GetText(StringTable.Lookup(421105999), StringTable.Lookup(421106001)), DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).tPercentDone, SystemInfo.FormatByteSize(DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).tTotalBytesLeft, False))
-                    My.Forms.SeedingLimitsForm.GetFirstLimitBox().Enabled = True
-                    My.Forms.SeedingLimitsForm.GetSecondLimitBox().Enabled = True
-                    My.Forms.SeedingLimitsForm.GetThirdLimitBox().Enabled = True
+                    My.Forms.SeedingLimitsForm.GetPercentLimitBox().Enabled = True
+                    My.Forms.SeedingLimitsForm.GetBytesLimitBox().Enabled = True
+                    My.Forms.SeedingLimitsForm.GetMinutesLimitBox().Enabled = True
                 End If
                 If My.Forms.SeedingLimitsForm.ShowDialog() = DialogResult.OK Then
-                    DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).SetSeedingLimits(My.Forms.SeedingLimitsForm.GetFirstLimit(), My.Forms.SeedingLimitsForm.GetSecondLimit(), My.Forms.SeedingLimitsForm.GetThirdLimit())
+                    DirectCast(GetObjectListView().SelectedObjects(0), HashedItem).SetSeedingLimits(My.Forms.SeedingLimitsForm.GetPercentLimit(), My.Forms.SeedingLimitsForm.GetBytesLimit(), My.Forms.SeedingLimitsForm.GetMinutesLimit())
                 End If
             End If
         End If

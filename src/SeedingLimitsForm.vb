@@ -8,19 +8,19 @@ Partial Friend NotInheritable Class SeedingLimitsForm
         Return labelInfo
     End Function
 
-    Friend Function GetFirstLimitBox() As TextBox
+    Friend Function GetPercentLimitBox() As TextBox
         Return textBoxPercent
     End Function
 
-    Friend Function GetSecondLimitBox() As TextBox
+    Friend Function GetBytesLimitBox() As TextBox
         Return textBoxBytes
     End Function
 
-    Friend Function GetThirdLimitBox() As TextBox
+    Friend Function GetMinutesLimitBox() As TextBox
         Return textBoxMinutes
     End Function
 
-    Friend Function GetFirstLimit() As Double
+    Friend Function GetPercentLimit() As Double
         If Not textBoxPercent.Enabled Then Return 0
         Try
             Return Math.Max(0, Math.Min(100, CDbl(textBoxPercent.Text)))
@@ -29,7 +29,7 @@ Partial Friend NotInheritable Class SeedingLimitsForm
         End Try
     End Function
 
-    Friend Function GetSecondLimit() As ULong
+    Friend Function GetBytesLimit() As ULong
         If Not textBoxBytes.Enabled Then Return 0
         Try
             Return CULng(textBoxBytes.Text)
@@ -38,7 +38,7 @@ Partial Friend NotInheritable Class SeedingLimitsForm
         End Try
     End Function
 
-    Friend Function GetThirdLimit() As UInteger
+    Friend Function GetMinutesLimit() As UInteger
         If Not textBoxMinutes.Enabled Then Return 0
         Try
             Return CUInt(textBoxMinutes.Text)

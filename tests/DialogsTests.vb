@@ -94,41 +94,41 @@ Public Class DialogsTests
     Public Sub SeedingLimitsParseAndCapTheBoxes()
         Dim dialog As SeedingLimitsForm = My.Forms.SeedingLimitsForm
         dialog.GetInfoLabel().Text = "50% done"
-        dialog.GetFirstLimitBox().Enabled = True
-        dialog.GetSecondLimitBox().Enabled = True
-        dialog.GetThirdLimitBox().Enabled = True
+        dialog.GetPercentLimitBox().Enabled = True
+        dialog.GetBytesLimitBox().Enabled = True
+        dialog.GetMinutesLimitBox().Enabled = True
         Dim result As DialogResult = RunDialog(dialog, Sub()
-                                                           dialog.GetFirstLimitBox().Text = "150"
-                                                           dialog.GetSecondLimitBox().Text = "5000000000"
-                                                           dialog.GetThirdLimitBox().Text = "soon"
+                                                           dialog.GetPercentLimitBox().Text = "150"
+                                                           dialog.GetBytesLimitBox().Text = "5000000000"
+                                                           dialog.GetMinutesLimitBox().Text = "soon"
                                                            dialog.mclOK.PerformClick()
                                                        End Sub)
         Assert.Equal(DialogResult.OK, result)
-        Assert.Equal(100.0, dialog.GetFirstLimit())
-        Assert.Equal(5000000000UL, dialog.GetSecondLimit())
-        Assert.Equal(0UI, dialog.GetThirdLimit())
-        MakeItem("http://a/announce").SetSeedingLimits(dialog.GetFirstLimit(), dialog.GetSecondLimit(), dialog.GetThirdLimit())
+        Assert.Equal(100.0, dialog.GetPercentLimit())
+        Assert.Equal(5000000000UL, dialog.GetBytesLimit())
+        Assert.Equal(0UI, dialog.GetMinutesLimit())
+        MakeItem("http://a/announce").SetSeedingLimits(dialog.GetPercentLimit(), dialog.GetBytesLimit(), dialog.GetMinutesLimit())
     End Sub
 
     <Fact>
     Public Sub SeedingLimitsOfAFinishedItemStayDisabledAndReadZero()
         Dim dialog As SeedingLimitsForm = My.Forms.SeedingLimitsForm
-        dialog.GetFirstLimitBox().Text = "40"
-        dialog.GetSecondLimitBox().Text = "1000"
-        dialog.GetThirdLimitBox().Text = "60"
-        dialog.GetFirstLimitBox().Enabled = False
-        dialog.GetSecondLimitBox().Enabled = False
-        dialog.GetThirdLimitBox().Enabled = False
+        dialog.GetPercentLimitBox().Text = "40"
+        dialog.GetBytesLimitBox().Text = "1000"
+        dialog.GetMinutesLimitBox().Text = "60"
+        dialog.GetPercentLimitBox().Enabled = False
+        dialog.GetBytesLimitBox().Enabled = False
+        dialog.GetMinutesLimitBox().Enabled = False
         Dim enabled As Boolean = True
         Dim result As DialogResult = RunDialog(dialog, Sub()
-                                                           enabled = dialog.GetFirstLimitBox().Enabled Or dialog.GetSecondLimitBox().Enabled Or dialog.GetThirdLimitBox().Enabled
+                                                           enabled = dialog.GetPercentLimitBox().Enabled Or dialog.GetBytesLimitBox().Enabled Or dialog.GetMinutesLimitBox().Enabled
                                                            dialog.mclOK.PerformClick()
                                                        End Sub)
         Assert.Equal(DialogResult.OK, result)
         Assert.False(enabled)
-        Assert.Equal(0.0, dialog.GetFirstLimit())
-        Assert.Equal(0UL, dialog.GetSecondLimit())
-        Assert.Equal(0UI, dialog.GetThirdLimit())
+        Assert.Equal(0.0, dialog.GetPercentLimit())
+        Assert.Equal(0UL, dialog.GetBytesLimit())
+        Assert.Equal(0UI, dialog.GetMinutesLimit())
     End Sub
 
     <Fact>

@@ -195,7 +195,7 @@ Public Class MainFormTests
             a.tTotalBytesLeft = 0
             Dim boxEnabled As Boolean = True
             Answering(Sub() f.SeedingLimitsMenuItem.PerformClick(), Press("Yes"), Sub(d)
-                boxEnabled = DirectCast(d, SeedingLimitsForm).GetFirstLimitBox().Enabled
+                boxEnabled = DirectCast(d, SeedingLimitsForm).GetPercentLimitBox().Enabled
                 d.DialogResult = DialogResult.OK
             End Sub)
             Assert.False(boxEnabled)
