@@ -73,14 +73,12 @@ Friend NotInheritable Class OwnerDrawTabControl
             Case -1
             Case 0
                 Dim rect As Rectangle = GetTabRect(SelectedIndex)
-                Dim right As Integer = rect.Right
 
-                e.Graphics.DrawLine(SystemPens.ControlLightLight, rect.Left + 2, rect.Bottom + 1, right - 2, rect.Bottom + 1)
+                e.Graphics.DrawLine(SystemPens.ControlLightLight, rect.Left + 2, rect.Bottom + 1, rect.Right - 2, rect.Bottom + 1)
             Case Else
                 Dim rect As Rectangle = GetTabRect(SelectedIndex)
-                Dim right As Integer = rect.Right
 
-                e.Graphics.DrawLine(SystemPens.ControlLightLight, rect.Left + 6 - rect.Height, rect.Bottom + 1, right - 2, rect.Bottom + 1)
+                e.Graphics.DrawLine(SystemPens.ControlLightLight, rect.Left + 6 - rect.Height, rect.Bottom + 1, rect.Right - 2, rect.Bottom + 1)
         End Select
 
     End Sub
